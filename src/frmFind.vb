@@ -1,0 +1,69 @@
+Option Strict Off
+Option Explicit On
+Friend Class frmFind
+    Inherits System.Windows.Forms.Form
+	
+	''' <summary>
+	''' Must be set before the form is shown. Search, Escape and closing all use it and fail if it
+	''' is Nothing.
+	''' </summary>
+	Public richText As RichTextBox
+
+    Private Sub cmdSearch_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSearch.Click
+        Me.Hide()
+        FindText(richText)
+    End Sub
+	
+	Private Sub frmFind_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+		txtSearch.Focus()
+	End Sub
+	
+	''' <summary>
+	''' Escape (27) hides the form and returns focus to richText. Other keys pass through unchanged.
+	''' </summary>
+	Private Sub frmFind_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
+        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		
+			If KeyAscii = 27 Then
+            Me.Hide()
+				richText.Focus()
+			End If
+			eventArgs.KeyChar = Chr(KeyAscii)
+			If KeyAscii = 0 Then
+				eventArgs.Handled = True
+			End If
+	End Sub
+	
+	Private Sub frmFind_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		optDown.Checked = True
+	End Sub
+	
+	''' <summary>
+	''' Cancel is forced False, so the close goes ahead after hiding and refocusing richText.
+	''' </summary>
+	Private Sub frmFind_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Dim Cancel As Boolean = eventArgs.Cancel
+        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
+		Cancel = False
+        Me.Hide()
+		richText.Focus()
+        eventArgs.Cancel = Cancel
+    End Sub
+	
+	''' <summary>
+	''' KeyPreview is off, so keys typed in txtSearch never reach the form handler. This repeats its
+	''' Escape handling.
+	''' </summary>
+	Private Sub txtSearch_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
+        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		
+			If KeyAscii = 27 Then
+            Me.Hide()
+				richText.Focus()
+			End If
+			eventArgs.KeyChar = Chr(KeyAscii)
+			If KeyAscii = 0 Then
+				eventArgs.Handled = True
+			End If
+	End Sub
+End Class
