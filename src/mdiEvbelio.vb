@@ -71,6 +71,9 @@ Friend Class mdiEvbelio
         WindowState = System.Windows.Forms.FormWindowState.Maximized
         'UPGRADE_WARNING(Form method frmMDI.Hide se actualizó a Form.Hide. Haga clic aquí para obtener más información.)
         Me.Hide()
+        ' Mono keeps the designer size until the maximized window is shown, so the screen's work
+        ' area is taken before the MdiClient is measured.
+        Bounds = Screen.PrimaryScreen.WorkingArea
 
         ' Get MDI client area size.
         Dim ctlMDI As Control

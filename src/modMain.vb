@@ -965,7 +965,7 @@ InvalidKey:
 
         ya = Year(curDate)
         MMa = Month(curDate)
-        DDa = Day(curDate)
+        DDa = Microsoft.VisualBasic.Day(curDate)
 
         ' Each field mixes the day into the month and year values. KeyToDate must subtract the
         ' same constants in the opposite order.
