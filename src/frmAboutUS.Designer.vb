@@ -34,12 +34,12 @@ Option Explicit On
 		Me.lblLicense.Font = New System.Drawing.Font("Consolas", 9.75!)
 		Me.lblLicense.Location = New System.Drawing.Point(12, 44)
 		Me.lblLicense.Name = "lblLicense"
-		Me.lblLicense.Size = New System.Drawing.Size(296, 60)
+		Me.lblLicense.Size = New System.Drawing.Size(296, 76)
 		'
 		'cmdOk
 		'
 		Me.cmdOk.DialogResult = System.Windows.Forms.DialogResult.OK
-		Me.cmdOk.Location = New System.Drawing.Point(233, 110)
+		Me.cmdOk.Location = New System.Drawing.Point(233, 124)
 		Me.cmdOk.Name = "cmdOk"
 		Me.cmdOk.Size = New System.Drawing.Size(75, 25)
 		Me.cmdOk.Text = "OK"
@@ -48,7 +48,7 @@ Option Explicit On
 		'
 		Me.AcceptButton = Me.cmdOk
 		Me.CancelButton = Me.cmdOk
-		Me.ClientSize = New System.Drawing.Size(320, 147)
+		Me.ClientSize = New System.Drawing.Size(320, 161)
 		Me.Controls.Add(Me.lblProduct)
 		Me.Controls.Add(Me.lblLicense)
 		Me.Controls.Add(Me.cmdOk)

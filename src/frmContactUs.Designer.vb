@@ -25,12 +25,12 @@ Option Explicit On
 		Me.lblContact.Font = New System.Drawing.Font("Consolas", 9.75!)
 		Me.lblContact.Location = New System.Drawing.Point(12, 12)
 		Me.lblContact.Name = "lblContact"
-		Me.lblContact.Size = New System.Drawing.Size(336, 80)
+		Me.lblContact.Size = New System.Drawing.Size(336, 100)
 		Me.lblContact.Text = "Thank you for trying EvbeLio." & vbCrLf & vbCrLf & "To buy a license or for any question, please contact Mivotec Technologies:" & vbCrLf & "http://www.mivotectech.com"
 		'
 		'cmdClose
 		'
-		Me.cmdClose.Location = New System.Drawing.Point(273, 100)
+		Me.cmdClose.Location = New System.Drawing.Point(273, 120)
 		Me.cmdClose.Name = "cmdClose"
 		Me.cmdClose.Size = New System.Drawing.Size(75, 25)
 		Me.cmdClose.Text = "Close"
@@ -38,7 +38,7 @@ Option Explicit On
 		'frmContactUs
 		'
 		Me.AcceptButton = Me.cmdClose
-		Me.ClientSize = New System.Drawing.Size(360, 137)
+		Me.ClientSize = New System.Drawing.Size(360, 157)
 		Me.Controls.Add(Me.lblContact)
 		Me.Controls.Add(Me.cmdClose)
 		Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog

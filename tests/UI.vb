@@ -1,0 +1,113 @@
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' EvbeLio's default form instances belong to the thread that made them, so every test body runs
+''' on one thread that keeps a message loop, as the program's own Sub Main does.
+''' </summary>
+Friend Module UI
+    Private marshal As Control
+    Private started As Boolean
+
+    Private Sub StartThread()
+        Dim ready As New ManualResetEventSlim()
+        Dim loopThread As New Thread(Sub()
+                                         marshal = New Control()
+                                         marshal.CreateControl()
+                                         Dim handle As IntPtr = marshal.Handle
+                                         ready.Set()
+                                         Application.Run()
+                                     End Sub)
+        loopThread.SetApartmentState(ApartmentState.STA)
+        loopThread.IsBackground = True
+        loopThread.Start()
+        ready.Wait()
+    End Sub
+
+    ''' <summary>Runs body on the UI thread and rethrows what it throws.</summary>
+    Public Sub Run(ByVal body As Action)
+        SyncLock GetType(UI)
+            If marshal Is Nothing Then StartThread()
+        End SyncLock
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim done As New ManualResetEventSlim()
+        marshal.BeginInvoke(New MethodInvoker(Sub()
+                                                  Try
+                                                      body()
+                                                  Catch ex As Exception
+                                                      failure = ExceptionDispatchInfo.Capture(ex)
+                                                  Finally
+                                                      done.Set()
+                                                  End Try
+                                              End Sub))
+        If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The UI thread did not finish")
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Runs body on the UI thread and answers each modal dialog it opens by clicking the button
+    ''' named by the next answer (Cancel once they run out). Returns the text each dialog showed.
+    ''' </summary>
+    Public Function Answering(ByVal body As Action, ByVal ParamArray answers() As String) As List(Of String)
+        Dim shown As New List(Of String)
+        Run(Sub()
+                Dim pending As New Queue(Of String)(answers)
+                Dim answered As New HashSet(Of Form)
+                Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+                AddHandler timer.Tick, Sub()
+                                           answered.RemoveWhere(Function(f) Not f.Visible)
+                                           Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f))
+                                           If dialog Is Nothing Then Return
+                                           answered.Add(dialog)
+                                           Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                           shown.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
+                                           Dim answer As String = If(pending.Count > 0, pending.Dequeue(), "Cancel")
+                                           Dim button As Button = FindButton(dialog, answer)
+                                           If button Is Nothing Then dialog.DialogResult = DialogResult.Cancel Else button.PerformClick()
+                                       End Sub
+                timer.Start()
+                Try
+                    body()
+                Finally
+                    timer.Dispose()
+                End Try
+            End Sub)
+        Return shown
+    End Function
+
+    Private Function FindButton(ByVal parent As Control, ByVal caption As String) As Button
+        For Each child As Control In parent.Controls
+            If TypeOf child Is Button AndAlso child.Text.Replace("&", "") = caption Then Return CType(child, Button)
+            Dim inner As Button = FindButton(child, caption)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>The program's default form instances.</summary>
+    Public ReadOnly Property Forms() As Global.Evbelio.My.MyProject.MyForms
+        Get
+            Return Global.Evbelio.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Starts EvbeLio once, as its Sub Main does: the main window's Load runs the trial gate and
+    ''' a first run's licence agreement is accepted.
+    ''' </summary>
+    Public Sub StartProgram()
+        If started Then Return
+        Answering(Sub() Forms.mdiEvbelio.Show(), "Accept")
+        started = True
+    End Sub
+
+    ''' <summary>A new empty folder for a test's files.</summary>
+    Public Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "evbelio-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+End Module
