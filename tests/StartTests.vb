@@ -9,9 +9,8 @@ Public Class StartTests
         UI.Run(Sub()
                    Dim editor = UI.Forms.frmTextControl
                    Assert.True(UI.Forms.mdiEvbelio.Visible)
-                   Assert.Equal({" Input ", " Script ", " Output "}, editor.tabFiles.TabPages.Cast(Of TabPage).Select(Function(t) t.Text).ToArray())
-                   Assert.Contains("startCriteria", editor.richTextScript.Text)
-                   Assert.Equal("File:<None>", editor.lblScriptStatus.Text)
+                   Assert.Equal({" Input ", " Script ", " Output ", "File:<None>"}, UI.AtStart.Take(4).ToArray())
+                   Assert.Equal(File.ReadAllText("template_script.txt"), UI.AtStart(4) & vbLf)
                    Assert.True(UI.Forms.frmError.Visible AndAlso UI.Forms.frmSection.Visible)
                    Assert.True(UI.Forms.frmError.Top > editor.Bottom - 1 AndAlso UI.Forms.frmSection.Left > UI.Forms.frmError.Right - 1)
                End Sub)

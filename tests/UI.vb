@@ -98,9 +98,16 @@ Friend Module UI
     ''' Starts EvbeLio once, as its Sub Main does: the main window's Load runs the trial gate and
     ''' a first run's licence agreement is accepted.
     ''' </summary>
+    ''' <summary>The tab captions, the script's file label and the script text right after the start.</summary>
+    Public AtStart() As String
+
     Public Sub StartProgram()
         If started Then Return
-        Answering(Sub() Forms.mdiEvbelio.Show(), "Accept")
+        Answering(Sub()
+                      Forms.mdiEvbelio.Show()
+                      Dim editor = Forms.frmTextControl
+                      AtStart = editor.tabFiles.TabPages.Cast(Of TabPage).Select(Function(t) t.Text).Concat({editor.lblScriptStatus.Text, editor.richTextScript.Text}).ToArray()
+                  End Sub, "Accept")
         started = True
     End Sub
 
@@ -110,4 +117,13 @@ Friend Module UI
         Directory.CreateDirectory(folder)
         Return folder
     End Function
+End Module
+
+Friend Module ProgramState
+    ''' <summary>Leaves the three tabs unchanged, as after a save, so no test meets another's question.</summary>
+    Public Sub ForgetChanges()
+        Global.Evbelio.modMain.inputFileChanged = False
+        Global.Evbelio.modMain.scriptFileChanged = False
+        Global.Evbelio.modMain.outputFileChanged = False
+    End Sub
 End Module
