@@ -36,9 +36,9 @@ Friend Class frmMultiScript
 		End If
 		For i = 0 To fileCount - 1
 			filename = scriptFilenames(i)
-			' The path is split at the last backslash. The folder goes to column 0 and the bare
+			' The path is split at the last path separator. The folder goes to column 0 and the bare
 			' name to column 1.
-			position = InStrRev(filename, "\")
+			position = InStrRev(filename, System.IO.Path.DirectorySeparatorChar)
 			tpath = Mid(filename, 1, position - 1)
 			filename = Mid(filename, position + 1)
 			lstFiles.Items.Add(tpath)

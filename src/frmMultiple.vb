@@ -54,8 +54,8 @@ Friend Class frmMultiple
 
 		For i = 0 To fileCount - 1
 			tfilename = tempStr(i)
-			' Splits on the last backslash: folder goes to column 0, file name to column 1.
-			j = InStrRev(tfilename, "\")
+			' Splits on the last path separator: folder goes to column 0, file name to column 1.
+			j = InStrRev(tfilename, System.IO.Path.DirectorySeparatorChar)
 			inputdir = Mid(tfilename, 1, j - 1)
 			tfilename = Mid(tfilename, j + 1)
 
@@ -231,8 +231,8 @@ ErrorHandler:
 				tempStr = VB6.Format(Today, "yyyymmdd") & VB6.Format(TimeOfDay, "hhmmss") & "-" & i
 				fnOutfile = folders & "\" & tempStr & ".out.txt"
 
-				rtlPos = InStrRev(outFileSingleName, "\")
-				' The combined path is split on its last backslash so the Output File view can
+				rtlPos = InStrRev(outFileSingleName, System.IO.Path.DirectorySeparatorChar)
+				' The combined path is split on its last path separator so the Output File view can
 				' rebuild it from columns 3 and 4.
 				outputdir = Mid(outFileSingleName, 1, rtlPos - 1)
 				outFile = Mid(outFileSingleName, rtlPos + 1)
@@ -301,8 +301,8 @@ ErrorHandler:
 				Shell32Bit((p2tpdfCmd), "Yes")
 
 				If outFileSingleMultiple = "SINGLE" Then
-					' Empty results add nothing to the combined file.
-					If FileLen(fnOutfile) > 0 Then
+					' Empty or missing results add nothing to the combined file.
+					If Dir(fnOutfile) <> "" AndAlso FileLen(fnOutfile) > 0 Then
 						System.IO.File.AppendAllText(outFileSingleName, System.IO.File.ReadAllText(fnOutfile))
 					End If
 				End If
