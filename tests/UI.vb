@@ -48,25 +48,50 @@ Friend Module UI
     End Sub
 
     ''' <summary>
-    ''' Runs body on the UI thread and answers each modal dialog it opens by clicking the button
-    ''' named by the next answer (Cancel once they run out). Returns the text each dialog showed.
+    ''' Runs body on the UI thread and answers each modal dialog it opens with the next answer: the
+    ''' text or name of a button or option to click, or "file:" and a name for a file dialog (Cancel
+    ''' once they run out). Returns the text each dialog showed.
     ''' </summary>
     Public Function Answering(ByVal body As Action, ByVal ParamArray answers() As String) As List(Of String)
         Dim shown As New List(Of String)
         Run(Sub()
                 Dim pending As New Queue(Of String)(answers)
                 Dim answered As New HashSet(Of Form)
+                ' A dialog such as a file dialog may come back as the same form; once hidden it is new again.
+                Dim forget As EventHandler = Sub(sender, e) If Not CType(sender, Form).Visible Then answered.Remove(CType(sender, Form))
                 Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
                 AddHandler timer.Tick, Sub()
-                                           answered.RemoveWhere(Function(f) Not f.Visible)
                                            Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f))
                                            If dialog Is Nothing Then Return
                                            answered.Add(dialog)
+                                           RemoveHandler dialog.VisibleChanged, forget
+                                           AddHandler dialog.VisibleChanged, forget
                                            Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                            shown.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
                                            Dim answer As String = If(pending.Count > 0, pending.Dequeue(), "Cancel")
-                                           Dim button As Button = FindButton(dialog, answer)
-                                           If button Is Nothing Then dialog.DialogResult = DialogResult.Cancel Else button.PerformClick()
+                                           Try
+                                               If answer.StartsWith("file:") Then
+                                                   ' A file dialog: the name goes in its editable box, then Open or Save.
+                                                   FindAll(dialog).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = answer.Substring(5)
+                                                   answer = If(FindButton(dialog, "Open") Is Nothing, "Save", "Open")
+                                               End If
+                                               Dim choice As ButtonBase = FindAll(dialog).OfType(Of ButtonBase).FirstOrDefault(Function(b) b.Name = answer OrElse b.Text.Replace("&", "") = answer)
+                                               ' The click is posted, so a dialog it opens meets this timer again. An
+                                               ' option, or a button that leaves the dialog open, takes the next answer too.
+                                               dialog.BeginInvoke(New MethodInvoker(Sub()
+                                                                                        If choice Is Nothing Then
+                                                                                            dialog.DialogResult = DialogResult.Cancel
+                                                                                        ElseIf TypeOf choice Is RadioButton Then
+                                                                                            CType(choice, RadioButton).Checked = True
+                                                                                        Else
+                                                                                            CType(choice, IButtonControl).PerformClick()
+                                                                                        End If
+                                                                                        If dialog.Visible AndAlso dialog.DialogResult = DialogResult.None Then answered.Remove(dialog)
+                                                                                    End Sub))
+                                           Catch ex As Exception
+                                               shown.Add("answer failed: " & ex.Message)
+                                               dialog.DialogResult = DialogResult.Cancel
+                                           End Try
                                        End Sub
                 timer.Start()
                 Try
@@ -78,13 +103,12 @@ Friend Module UI
         Return shown
     End Function
 
+    Private Function FindAll(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(child) {child}.Concat(FindAll(child)))
+    End Function
+
     Private Function FindButton(ByVal parent As Control, ByVal caption As String) As Button
-        For Each child As Control In parent.Controls
-            If TypeOf child Is Button AndAlso child.Text.Replace("&", "") = caption Then Return CType(child, Button)
-            Dim inner As Button = FindButton(child, caption)
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
+        Return FindAll(parent).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = caption)
     End Function
 
     ''' <summary>The program's default form instances.</summary>
