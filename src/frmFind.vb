@@ -10,7 +10,7 @@ Friend Class frmFind
 	Public richText As RichTextBox
 
     Private Sub cmdSearch_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSearch.Click
-        Me.Hide()
+        Me.Close()
         FindText(richText)
     End Sub
 	
@@ -19,13 +19,13 @@ Friend Class frmFind
 	End Sub
 	
 	''' <summary>
-	''' Escape (27) hides the form and returns focus to richText. Other keys pass through unchanged.
+	''' Escape (27) closes the form and returns focus to richText. Other keys pass through unchanged.
 	''' </summary>
 	Private Sub frmFind_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 			If KeyAscii = 27 Then
-            Me.Hide()
+            Me.Close()
 				richText.Focus()
 			End If
 			eventArgs.KeyChar = Chr(KeyAscii)
@@ -58,7 +58,7 @@ Friend Class frmFind
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
 			If KeyAscii = 27 Then
-            Me.Hide()
+            Me.Close()
 				richText.Focus()
 			End If
 			eventArgs.KeyChar = Chr(KeyAscii)

@@ -8,7 +8,7 @@ Friend Class frmReplace
 	
 	
 	Private Sub cmdReplace_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReplace.Click
-		Me.Hide()
+		Me.Close()
 		ReplaceText(richText)
 	End Sub
 	
@@ -35,10 +35,10 @@ Friend Class frmReplace
 	Private Sub txtReplace_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtReplace.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		
-		' 27 is Escape, which hides the dialog and returns focus to the editor without replacing
+		' 27 is Escape, which closes the dialog and returns focus to the editor without replacing
 		' anything.
 		If KeyAscii = 27 Then
-			Me.Hide()
+			Me.Close()
 			Me.richText.Focus()
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
@@ -51,7 +51,7 @@ Friend Class frmReplace
 	Private Sub txtSearch_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		If KeyAscii = 27 Then
-			Me.Hide()
+			Me.Close()
 			Me.richText.Focus()
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
