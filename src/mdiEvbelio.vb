@@ -155,7 +155,9 @@ Friend Class mdiEvbelio
             frmHelp.Close()
         End If
 
-        If licenseType = "DEMO" And Not contactShown Then
+        If cancel Then
+            ' A child window kept its unsaved file, so the program stays open.
+        ElseIf licenseType = "DEMO" And Not contactShown Then
             'UPGRADE_WARNING(Form method frmMDI.Hide se actualizó a Form.Hide. Haga clic aquí para obtener más información.)
             Me.Hide()
             frmContactUs.Show()

@@ -57,15 +57,11 @@ Friend Module UI
         Run(Sub()
                 Dim pending As New Queue(Of String)(answers)
                 Dim answered As New HashSet(Of Form)
-                ' A dialog such as a file dialog may come back as the same form; once hidden it is new again.
-                Dim forget As EventHandler = Sub(sender, e) If Not CType(sender, Form).Visible Then answered.Remove(CType(sender, Form))
                 Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
                 AddHandler timer.Tick, Sub()
                                            Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f))
                                            If dialog Is Nothing Then Return
                                            answered.Add(dialog)
-                                           RemoveHandler dialog.VisibleChanged, forget
-                                           AddHandler dialog.VisibleChanged, forget
                                            Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                            shown.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
                                            Dim answer As String = If(pending.Count > 0, pending.Dequeue(), "Cancel")
@@ -76,17 +72,19 @@ Friend Module UI
                                                    answer = If(FindButton(dialog, "Open") Is Nothing, "Save", "Open")
                                                End If
                                                Dim choice As ButtonBase = FindAll(dialog).OfType(Of ButtonBase).FirstOrDefault(Function(b) b.Name = answer OrElse b.Text.Replace("&", "") = answer)
-                                               ' The click is posted, so a dialog it opens meets this timer again. An
-                                               ' option, or a button that leaves the dialog open, takes the next answer too.
+                                               ' The click is posted, so a dialog it opens meets this timer again. Once it
+                                               ' returns, a dialog still open (an option was set, say) takes the next answer.
                                                dialog.BeginInvoke(New MethodInvoker(Sub()
                                                                                         If choice Is Nothing Then
                                                                                             dialog.DialogResult = DialogResult.Cancel
                                                                                         ElseIf TypeOf choice Is RadioButton Then
                                                                                             CType(choice, RadioButton).Checked = True
+                                                                                        ElseIf TypeOf choice Is CheckBox Then
+                                                                                            CType(choice, CheckBox).Checked = Not CType(choice, CheckBox).Checked
                                                                                         Else
                                                                                             CType(choice, IButtonControl).PerformClick()
                                                                                         End If
-                                                                                        If dialog.Visible AndAlso dialog.DialogResult = DialogResult.None Then answered.Remove(dialog)
+                                                                                        answered.Remove(dialog)
                                                                                     End Sub))
                                            Catch ex As Exception
                                                shown.Add("answer failed: " & ex.Message)
@@ -126,13 +124,20 @@ Friend Module UI
     Public AtStart() As String
 
     Public Sub StartProgram()
-        If started Then Return
+        If started AndAlso Forms.m_mdiEvbelio IsNot Nothing AndAlso Not Forms.m_mdiEvbelio.IsDisposed Then Return
         Answering(Sub()
                       Forms.mdiEvbelio.Show()
                       Dim editor = Forms.frmTextControl
-                      AtStart = editor.tabFiles.TabPages.Cast(Of TabPage).Select(Function(t) t.Text).Concat({editor.lblScriptStatus.Text, editor.richTextScript.Text}).ToArray()
+                      If AtStart Is Nothing Then AtStart = editor.tabFiles.TabPages.Cast(Of TabPage).Select(Function(t) t.Text).Concat({editor.lblScriptStatus.Text, editor.richTextScript.Text}).ToArray()
                   End Sub, "Accept")
         started = True
+    End Sub
+
+    ''' <summary>Raises a control's event as Windows Forms does, through its protected On... method.</summary>
+    Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal args As EventArgs)
+        Dim onEvent As MethodInfo = GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing)
+        If onEvent Is Nothing Then onEvent = GetType(Form).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance)
+        onEvent.Invoke(target, {args})
     End Sub
 
     ''' <summary>A new empty folder for a test's files.</summary>

@@ -1,0 +1,228 @@
+Imports System.Drawing
+Imports Evbelio
+
+Public Class EditorTests
+
+    Private Shared Function Caption(ByVal index As Integer) As String
+        Return UI.Forms.frmTextControl.tabFiles.TabPages(index).Text
+    End Function
+
+    Private Shared Sub Type(ByVal box As RichTextBox, ByVal text As String)
+        box.SelectedText = text
+        UI.Raise(box, "OnKeyPress", New KeyPressEventArgs("x"c))
+    End Sub
+
+    <Fact>
+    Public Sub FileMenusOpenSaveAskAndFollowTheSelectedTab()
+        UI.StartProgram()
+        Dim folder = UI.NewFolder()
+        Dim input As String = Path.Combine(folder, "in.txt"), saved As String = Path.Combine(folder, "out.txt")
+        File.WriteAllText(input, "first" & vbLf)
+        Dim shown = UI.Answering(Sub()
+                                     ProgramState.ForgetChanges()
+                                     Dim editor = UI.Forms.frmTextControl, main = UI.Forms.mdiEvbelio
+                                     main.mnuInputOpen.PerformClick()
+                                     Assert.Equal(input, editor.lblInputStatus.Text)
+                                     Type(editor.richTextInput, "more ")
+                                     Assert.Equal("*Input ", Caption(0))
+                                     UI.Raise(editor.richTextInput, "OnKeyPress", New KeyPressEventArgs(ChrW(19)))
+                                     Assert.Equal(" Input ", Caption(0))
+                                     Assert.StartsWith("more first", File.ReadAllText(input))
+                                     Type(editor.richTextInput, "x")
+                                     main.mnuInputNew.PerformClick()
+                                     Assert.Contains("more", editor.richTextInput.Text)
+                                     main.mnuInputClose.PerformClick()
+                                     Assert.Equal("", editor.richTextInput.Text)
+                                     Assert.Equal("File:<None>", editor.lblInputStatus.Text)
+                                     Assert.Equal(" Input ", Caption(0))
+                                     main.mnuOutputClose.PerformClick()
+                                     Assert.Equal("File:<None>", editor.lblOutputStatus.Text)
+                                     editor.richTextOutput.Text = "result"
+                                     editor.SetFileChanged("Output")
+                                     editor.tabFiles.SelectedIndex = 2
+                                     main.BTN_SAVE.PerformClick()
+                                     Assert.Equal(saved, editor.lblOutputStatus.Text)
+                                     Assert.Equal(" Output ", Caption(2))
+                                 End Sub, "file:" & input, "Cancel", "No", "file:" & saved)
+        Assert.Equal({"Open", "Do you want to save the input file already open?", "Do you want to save the input file already open?", "Save As"}, shown.ToArray())
+        Assert.Equal("result", File.ReadAllText(saved))
+    End Sub
+
+    <Fact>
+    Public Sub ACancelledSaveStopsNewAndExit()
+        UI.StartProgram()
+        Dim shown = UI.Answering(Sub()
+                                     ProgramState.ForgetChanges()
+                                     Dim editor = UI.Forms.frmTextControl
+                                     modMain.inputNew()
+                                     Type(editor.richTextInput, "keep me")
+                                     modMain.inputNew()
+                                     Assert.Equal("keep me", editor.richTextInput.Text)
+                                     UI.Forms.mdiEvbelio.Close()
+                                     Assert.True(UI.Forms.mdiEvbelio.Visible)
+                                     Assert.True(modMain.inputFileChanged)
+                                     ProgramState.ForgetChanges()
+                                 End Sub, "Yes", "Cancel", "Yes", "Cancel")
+        Assert.Equal(4, shown.Count)
+        Assert.Equal("Do you want to save the input file?", shown(2))
+    End Sub
+
+    <Fact>
+    Public Sub ScriptIsHighlightedWhenTypedAndPasted()
+        UI.StartProgram()
+        UI.Run(Sub()
+                   ProgramState.ForgetChanges()
+                   modMain.scriptNew()
+                   Dim editor = UI.Forms.frmTextControl, script = editor.richTextScript
+                   script.Text = "Line" & vbLf
+                   script.Select(script.Text.Length, 0)
+                   script.SelectedText = "output "
+                   UI.Raise(script, "OnKeyUp", New KeyEventArgs(Keys.Space))
+                   script.Select(5, 6)
+                   Assert.Equal(Color.Blue.ToArgb(), script.SelectionColor.ToArgb())
+                   Clipboard.SetText("Trim(""a"") # note" & vbCrLf)
+                   script.Select(script.Text.Length, 0)
+                   UI.Forms.mdiEvbelio.mnuPaste.PerformClick()
+                   Assert.Equal("Line" & vbLf & "output Trim(""a"") # note" & vbLf, script.Text)
+                   Assert.Equal("*Script ", Caption(1))
+                   script.Select(12, 4)
+                   Assert.Equal(Color.Blue.ToArgb(), script.SelectionColor.ToArgb())
+                   script.Select(17, 3)
+                   Assert.Equal(Color.Red.ToArgb(), script.SelectionColor.ToArgb())
+                   script.Select(22, 6)
+                   Assert.Equal(Color.Green.ToArgb(), script.SelectionColor.ToArgb())
+                   ProgramState.ForgetChanges()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CutCopyAndPasteGoThroughTheClipboardFromTabsAndPanes()
+        UI.StartProgram()
+        UI.Run(Sub()
+                   ProgramState.ForgetChanges()
+                   Dim editor = UI.Forms.frmTextControl, main = UI.Forms.mdiEvbelio
+                   editor.Activate()
+                   editor.tabFiles.SelectedIndex = 0
+                   editor.richTextInput.Text = "alpha beta"
+                   editor.richTextInput.Select(0, 6)
+                   main.BTN_CUT.PerformClick()
+                   Assert.Equal("beta", editor.richTextInput.Text)
+                   editor.richTextInput.Select(4, 0)
+                   main.mnuPaste.PerformClick()
+                   Assert.Equal("betaalpha ", editor.richTextInput.Text)
+                   Assert.Equal("*Input ", Caption(0))
+                   UI.Forms.frmError.richTextError.Text = "an error line"
+                   UI.Forms.frmError.richTextError.Select(3, 5)
+                   UI.Forms.frmError.Activate()
+                   main.mnuCopy.PerformClick()
+                   Assert.Equal("error", Clipboard.GetText())
+                   editor.Activate()
+                   ProgramState.ForgetChanges()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FindGoesDownOrUpFromTheCaretWithOrWithoutCase()
+        UI.StartProgram()
+        UI.Answering(Sub()
+                         Dim editor = UI.Forms.frmTextControl, main = UI.Forms.mdiEvbelio
+                         editor.Activate()
+                         editor.tabFiles.SelectedIndex = 2
+                         Dim box = editor.richTextOutput
+                         box.Text = "Total one total two TOTAL"
+                         box.Select(0, 0)
+                         UI.Forms.frmFind.txtSearch.Text = "total"
+                         main.mnuFind.PerformClick()
+                         Assert.Equal(0, box.SelectionStart)
+                         UI.Raise(box, "OnKeyUp", New KeyEventArgs(Keys.F3))
+                         Assert.Equal(10, box.SelectionStart)
+                         main.mnuFind.PerformClick()
+                         Assert.Equal(10, box.SelectionStart)
+                         UI.Forms.frmFind.chkCaseSensitive.Checked = False
+                         box.Select(25, 0)
+                         main.mnuFindNext.PerformClick()
+                         Assert.Equal(20, box.SelectionStart)
+                         UI.Forms.frmSection.richTextSection.Text = "Section total"
+                         UI.Forms.frmSection.richTextSection.Select(13, 0)
+                         UI.Forms.frmSection.Activate()
+                         main.mnuFindNext.PerformClick()
+                         Assert.Equal(8, UI.Forms.frmSection.richTextSection.SelectionStart)
+                         Assert.Equal(5, UI.Forms.frmSection.richTextSection.SelectionLength)
+                         editor.Activate()
+                     End Sub, "Search", "optUp", "chkCaseSensitive", "Search")
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceOneOrAllFromTheCaretMarksTheTabChanged()
+        UI.StartProgram()
+        UI.Answering(Sub()
+                         ProgramState.ForgetChanges()
+                         Dim editor = UI.Forms.frmTextControl, main = UI.Forms.mdiEvbelio
+                         editor.Activate()
+                         editor.tabFiles.SelectedIndex = 0
+                         Dim box = editor.richTextInput
+                         box.Text = "cat cat cat Cat"
+                         box.Select(4, 0)
+                         UI.Forms.frmReplace.txtSearch.Text = "cat"
+                         UI.Forms.frmReplace.txtReplace.Text = "dog"
+                         main.mnuReplace.PerformClick()
+                         Assert.Equal("cat dog cat Cat", box.Text)
+                         Assert.Equal("*Input ", Caption(0))
+                         UI.Raise(box, "OnKeyUp", New KeyEventArgs(Keys.F5))
+                         Assert.Equal("cat dog dog Cat", box.Text)
+                         box.Select(4, 0)
+                         main.mnuReplace.PerformClick()
+                         Assert.Equal("cat dog dog dog", box.Text)
+                         ProgramState.ForgetChanges()
+                     End Sub, "Replace", "optAll", "chkCaseSensitive", "Replace")
+    End Sub
+
+    <Fact>
+    Public Sub RowAndColumnFollowTheCaretAndStripsResizeThePanesOnRelease()
+        UI.StartProgram()
+        UI.Run(Sub()
+                   Dim editor = UI.Forms.frmTextControl
+                   editor.richTextInput.Text = "ab" & vbLf & "cdef"
+                   editor.richTextInput.Select(6, 0)
+                   UI.Raise(editor.richTextInput, "OnClick", EventArgs.Empty)
+                   Assert.Equal(" Row:2 Col:4 ", editor.lblInputCursor.Text)
+
+                   Dim strip = UI.Forms.frmResizeHorizontal, errors = UI.Forms.frmError, sections = UI.Forms.frmSection
+                   Dim top As Integer = editor.Height, errorTop As Integer = errors.Top, errorWidth As Integer = errors.Width
+                   UI.Raise(strip, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 2, 0))
+                   UI.Raise(strip, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 10, -18, 0))
+                   Assert.Equal(top, editor.Height)
+                   UI.Raise(strip, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, -18, 0))
+                   Assert.Equal(top - 20, editor.Height)
+                   Assert.Equal(errorTop - 20, errors.Top)
+                   Assert.Equal(errorTop - 20, sections.Top)
+
+                   Dim bar = UI.Forms.frmResizeVertical
+                   Dim sectionLeft As Integer = sections.Left
+                   UI.Raise(bar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 10, 0))
+                   UI.Raise(bar, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 32, 10, 0))
+                   UI.Raise(bar, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 32, 10, 0))
+                   Assert.Equal(errorWidth + 30, errors.Width)
+                   Assert.Equal(sectionLeft + 30, sections.Left)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitAsksAboutEachChangedFileThenTheContactScreenEndsTheProgram()
+        UI.StartProgram()
+        Dim shown = UI.Answering(Sub()
+                                     ProgramState.ForgetChanges()
+                                     modMain.scriptFileChanged = True
+                                     modMain.outputFileChanged = True
+                                     Dim main = UI.Forms.mdiEvbelio
+                                     main.mnuExit.PerformClick()
+                                     Assert.False(main.Visible)
+                                     Assert.True(UI.Forms.frmContactUs.Visible)
+                                     UI.Forms.frmContactUs.cmdClose.PerformClick()
+                                     Assert.True(main.IsDisposed)
+                                 End Sub, "No", "No", "No", "No")
+        Assert.Equal(4, shown.Count)
+        Assert.Equal({"Do you want to save the script file?", "Do you want to save the output file?"}, shown.Take(2).ToArray())
+    End Sub
+
+End Class
