@@ -26,6 +26,7 @@ Public Class ExtractionTests
         File.WriteAllText(fileName, pdf.ToString(), Encoding.ASCII)
     End Sub
 
+    ''' <summary>The temp files of runs in the data folder.</summary>
     Private Shared Function TempFilesLeft() As String()
         Return Directory.GetFiles(modMain.appdatadir.Replace("\", "/")).Where(Function(f) Path.GetExtension(f).StartsWith(".ig")).ToArray()
     End Function
@@ -37,8 +38,10 @@ Public Class ExtractionTests
         Dim input As String = Path.Combine(folder, "in.txt"), script As String = Path.Combine(folder, "script.txt")
         File.WriteAllText(input, "one" & vbLf & "two" & vbLf)
         File.WriteAllText(script, GoodScript)
+        Dim before As String() = Nothing
         Dim shown = UI.Answering(Sub()
                                      ProgramState.ForgetChanges()
+                                     before = TempFilesLeft()
                                      modMain.inputOpen(input)
                                      modMain.scriptOpen(script)
                                      UI.Forms.mdiEvbelio.BTN_RUN.PerformClick()
@@ -52,14 +55,16 @@ Public Class ExtractionTests
                                      Assert.False(UI.Forms.frmLoading.Visible)
                                  End Sub)
         Assert.Empty(shown)
-        Assert.Empty(TempFilesLeft())
+        Assert.Equal(before, TempFilesLeft())
     End Sub
 
     <Fact>
     Public Sub RunOnUnsavedEditsUsesTempCopiesAndShowsTheErrorLogInRed()
         UI.StartProgram()
+        Dim before As String() = Nothing
         UI.Answering(Sub()
                          ProgramState.ForgetChanges()
+                         before = TempFilesLeft()
                          Dim editor = UI.Forms.frmTextControl
                          editor.richTextInput.Text = "typed input"
                          editor.SetFileChanged("Input")
@@ -75,7 +80,7 @@ Public Class ExtractionTests
                          Assert.Equal("", editor.richTextOutput.Text)
                          ProgramState.ForgetChanges()
                      End Sub)
-        Assert.Empty(TempFilesLeft())
+        Assert.Equal(before, TempFilesLeft())
     End Sub
 
     <Fact>
