@@ -7,8 +7,4 @@ Friend Class frmAboutUS
 		lblProduct.Text = "EvbeLio " & appVersion
 		lblLicense.Text = "License: " & licenseType & vbCrLf & "Days remaining: " & daysRemaining & vbCrLf & "Mivotec Technologies" & vbCrLf & "http://www.mivotectech.com"
 	End Sub
-
-	Private Sub cmdOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
-		Me.Close()
-	End Sub
 End Class
