@@ -2,7 +2,6 @@ Imports Evbelio
 
 Public Class BatchScreenTests
 
-    Private Const GoodScript As String = "startCriteria" & vbLf & "    Line IsSubstring """"" & vbLf & "output" & vbLf & "    Line" & vbLf
 
     Private Shared Function Statuses(ByVal list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem).Select(Function(row) row.SubItems(2).Text).ToArray()
@@ -17,7 +16,7 @@ Public Class BatchScreenTests
         File.WriteAllText(a, "alpha" & vbLf)
         File.WriteAllText(b, "beta" & vbLf)
         File.WriteAllText(c, "gamma" & vbLf)
-        File.WriteAllText(script, GoodScript)
+        File.WriteAllText(script, ExtractionTests.GoodScript)
         File.WriteAllText(combined, "old")
         Dim shown = UI.Answering(Sub()
                                      Dim batch = UI.Forms.frmMultiple
@@ -72,7 +71,7 @@ Public Class BatchScreenTests
         Dim pdf As String = Path.Combine(folder, "report.pdf")
         Dim good As String = Path.Combine(folder, "good.txt"), bad As String = Path.Combine(folder, "bad.txt")
         ExtractionTests.WritePdf(pdf, "Total 7")
-        File.WriteAllText(good, GoodScript)
+        File.WriteAllText(good, ExtractionTests.GoodScript)
         File.WriteAllText(bad, "   " & vbLf)
         UI.Answering(Sub()
                          Dim batch = UI.Forms.frmMultiScript

@@ -4,7 +4,7 @@ Imports Evbelio
 
 Public Class ExtractionTests
 
-    Private Const GoodScript As String = "# keep every line" & vbLf & "startCriteria" & vbLf & "    Line IsSubstring """"" & vbLf & "output" & vbLf & "    Line" & vbLf
+    Friend Const GoodScript As String = "# keep every line" & vbLf & "startCriteria" & vbLf & "    Line IsSubstring """"" & vbLf & "output" & vbLf & "    Line" & vbLf
 
     ''' <summary>A one-page PDF that shows text in one line.</summary>
     Friend Shared Sub WritePdf(ByVal fileName As String, ByVal text As String)
