@@ -239,9 +239,10 @@ Partial Friend Class frmTextControl
             End While
 			
 			' The whole range goes back to black first, so text that is no longer a keyword,
-			' comment or string loses its color.
+			' comment or string loses its color. It stops before a closing line break: Mono
+			' colors a range that ends on a break up to the next line's first character.
 			.SelectionStart = pStart
-			.SelectionLength = pEnd - pStart
+			.SelectionLength = pEnd - pStart - IIf(pEnd > 0 AndAlso Mid(.Text, pEnd, 1) = Chr(10), 1, 0)
 			.SelectionColor = System.Drawing.Color.Black
 			.SelectionLength = 0
 			

@@ -74,16 +74,20 @@ Public Class EditorTests
                    ProgramState.ForgetChanges()
                    modMain.scriptNew()
                    Dim editor = UI.Forms.frmTextControl, script = editor.richTextScript
-                   script.Text = "Line" & vbLf
-                   script.Select(script.Text.Length, 0)
+                   script.Text = "Line" & vbLf & vbLf & "Line"
+                   editor.formatKeywords()
+                   script.Select(5, 0)
                    script.SelectedText = "output "
                    UI.Raise(script, "OnKeyUp", New KeyEventArgs(Keys.Space))
                    script.Select(5, 6)
                    Assert.Equal(Color.Blue.ToArgb(), script.SelectionColor.ToArgb())
+                   ' The line below the typed one keeps its colour up to its first character.
+                   script.Select(13, 4)
+                   Assert.Equal(Color.Blue.ToArgb(), script.SelectionColor.ToArgb())
                    Clipboard.SetText("Trim(""a"") # note" & vbCrLf)
-                   script.Select(script.Text.Length, 0)
+                   script.Select(12, 0)
                    UI.Forms.mdiEvbelio.mnuPaste.PerformClick()
-                   Assert.Equal("Line" & vbLf & "output Trim(""a"") # note" & vbLf, script.Text)
+                   Assert.Equal("Line" & vbLf & "output Trim(""a"") # note" & vbLf & vbLf & "Line", script.Text)
                    Assert.Equal("*Script ", Caption(1))
                    script.Select(12, 4)
                    Assert.Equal(Color.Blue.ToArgb(), script.SelectionColor.ToArgb())
