@@ -22,13 +22,13 @@ Friend Class frmFind
 	''' Escape (27) closes the form and returns focus to richText. Other keys pass through unchanged.
 	''' </summary>
 	Private Sub frmFind_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
 		
 			If KeyAscii = 27 Then
             Me.Close()
 				richText.Focus()
 			End If
-			eventArgs.KeyChar = Chr(KeyAscii)
+			eventArgs.KeyChar = ChrW(KeyAscii)
 			If KeyAscii = 0 Then
 				eventArgs.Handled = True
 			End If
@@ -55,13 +55,13 @@ Friend Class frmFind
 	''' Escape handling.
 	''' </summary>
 	Private Sub txtSearch_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
 		
 			If KeyAscii = 27 Then
             Me.Close()
 				richText.Focus()
 			End If
-			eventArgs.KeyChar = Chr(KeyAscii)
+			eventArgs.KeyChar = ChrW(KeyAscii)
 			If KeyAscii = 0 Then
 				eventArgs.Handled = True
 			End If

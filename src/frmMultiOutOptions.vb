@@ -22,7 +22,6 @@ Friend Class frmMultiOutOptions
                 Me.Close()
             End If
         Else
-            frmMultiple.outFileSingleMultiple = "MULTIPLE"
             If optSelectFolder.Checked = True And Len(Trim(txtFolder.Text)) = 0 Then
                 MsgBox("Folder not specified")
                 Exit Sub
@@ -37,6 +36,7 @@ Friend Class frmMultiOutOptions
             End If
 
             'everything OK so update values in multiple in form
+            frmMultiple.outFileSingleMultiple = "MULTIPLE"
             If optInputFolder.Checked = True Then
                 frmMultiple.outFolder = "SAME_AS_INPUT"
             Else
@@ -232,22 +232,22 @@ err_cancelled:
     Private Sub txtPrefix_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtPrefix.KeyPress
         ' Esc closes the dialog without saving. The key is turned into a code and back, and a zero
         ' code is swallowed.
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
         If KeyAscii = 27 Then
             Me.Close()
         End If
-        eventArgs.KeyChar = Chr(KeyAscii)
+        eventArgs.KeyChar = ChrW(KeyAscii)
         If KeyAscii = 0 Then
             eventArgs.Handled = True
         End If
     End Sub
 
     Private Sub txtSuffix_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtSuffix.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
         If KeyAscii = 27 Then
             Me.Close()
         End If
-        eventArgs.KeyChar = Chr(KeyAscii)
+        eventArgs.KeyChar = ChrW(KeyAscii)
         If KeyAscii = 0 Then
             eventArgs.Handled = True
         End If

@@ -30,8 +30,8 @@ Friend Class frmMultiScript
 		mdiEvbelio.commdlgOpen.ShowDialog()
 		scriptFilenames = VB6.CopyArray(mdiEvbelio.commdlgOpen.FileNames)
 		fileCount = UBound(scriptFilenames) + 1
-		' A single empty name means nothing was chosen.
-		If fileCount = 1 And scriptFilenames(0) = "" Then
+		' No name, or a single empty one, means nothing was chosen.
+		If fileCount = 0 OrElse (fileCount = 1 And scriptFilenames(0) = "") Then
 			Exit Sub
 		End If
 		For i = 0 To fileCount - 1
@@ -98,7 +98,7 @@ ErrorHandler:
 		On Error GoTo ErrorHandler
 		mdiEvbelio.commdlgOpen.FileName = ""
 		mdiEvbelio.commdlgOpen.Filter = "EvbeLio Input File| *.*"
-		mdiEvbelio.commdlgOpen.ShowDialog()
+		If mdiEvbelio.commdlgOpen.ShowDialog() = DialogResult.Cancel Then Exit Sub
 		multiInputFileName = mdiEvbelio.commdlgOpen.FileName
 		txtInput.Text = multiInputFileName
 		Call SetControls()

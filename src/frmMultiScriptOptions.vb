@@ -217,12 +217,12 @@ Friend Class frmMultiScriptOptions
 	End Sub
 	
 	Private Sub txtPrefix_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtPrefix.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
 		
 		' Escape closes the dialog without saving, like Cancel.
 		If KeyAscii = 27 Then Me.Close()
 		
-		eventArgs.KeyChar = Chr(KeyAscii)
+		eventArgs.KeyChar = ChrW(KeyAscii)
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True
 		End If
@@ -230,11 +230,11 @@ Friend Class frmMultiScriptOptions
 	End Sub
 	
 	Private Sub txtSuffix_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtSuffix.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
 		
 		If KeyAscii = 27 Then Me.Close()
 		
-		eventArgs.KeyChar = Chr(KeyAscii)
+		eventArgs.KeyChar = ChrW(KeyAscii)
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True
 		End If

@@ -358,7 +358,7 @@ ErrorHandler:
 
 		mdiEvbelio.commdlgOpen.FileName = ""
 		mdiEvbelio.commdlgOpen.Filter = "EvbeLio Script File| *.*"
-		mdiEvbelio.commdlgOpen.ShowDialog()
+		If mdiEvbelio.commdlgOpen.ShowDialog() = DialogResult.Cancel Then Exit Sub
 
 		multiScriptFileName = mdiEvbelio.commdlgOpen.FileName
 		txtScript.Text = multiScriptFileName

@@ -33,7 +33,7 @@ Friend Class frmReplace
 	End Sub
 	
 	Private Sub txtReplace_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtReplace.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
 		
 		' 27 is Escape, which closes the dialog and returns focus to the editor without replacing
 		' anything.
@@ -41,7 +41,7 @@ Friend Class frmReplace
 			Me.Close()
 			Me.richText.Focus()
 		End If
-		eventArgs.KeyChar = Chr(KeyAscii)
+		eventArgs.KeyChar = ChrW(KeyAscii)
 		' A zero key code is marked handled so no null character reaches the box.
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True
@@ -49,12 +49,12 @@ Friend Class frmReplace
 	End Sub
 	
 	Private Sub txtSearch_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
 		If KeyAscii = 27 Then
 			Me.Close()
 			Me.richText.Focus()
 		End If
-		eventArgs.KeyChar = Chr(KeyAscii)
+		eventArgs.KeyChar = ChrW(KeyAscii)
 		If KeyAscii = 0 Then
 			eventArgs.Handled = True
 		End If

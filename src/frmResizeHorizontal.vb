@@ -36,9 +36,10 @@ Friend Class frmResizeHorizontal
 		Dim Y As Single = eventArgs.Y
 		If drag Then
 			' Y is relative to the bar, so moving Top by Y - prevY keeps the grab point under the
-			' cursor. Top stops at 0, but netY still counts the full mouse travel.
+			' cursor. Top stops at 0, so netY counts only the bar's own travel.
+			netY = CShort(netY - Me.Top)
 			Me.Top = BiggerInt(0, CInt(Me.Top + (Y - prevY)))
-			netY = CShort(netY + (Y - prevY))
+			netY = CShort(netY + Me.Top)
 		End If
 	End Sub
 	

@@ -38,11 +38,13 @@ Friend Class frmResizeVertical
         Dim Y As Single = eventArgs.Y
         If drag Then
             ' X is relative to the bar, which follows the cursor, so X - prevX is just the step
-            ' since the last move and prevX stays fixed.
+            ' since the last move and prevX stays fixed. Left stops at 0, so netX counts only the
+            ' bar's own travel.
+            netX = netX - Left
             Left = BiggerInt(0, Left + (X - prevX))
             ' Moves of +5 then +3 give netX 8. On release frmError grows by 8, and frmSection
             ' shifts right 8 and narrows 8.
-            netX = netX + (X - prevX)
+            netX = netX + Left
         End If
     End Sub
 	

@@ -104,16 +104,15 @@ Partial Friend Class frmTextControl
 		
 		With richTextScript
 			
-			' Each span list holds at most 2001 entries and stores positions as Short, so a
-			' formatted range must stay within 32767 characters.
-			Dim keyWordStart(2000) As Short
-			Dim keyWordEnd(2000) As Short
-			Dim lineStart(2000) As Short
-			Dim lineEnd(2000) As Short
-			Dim commentStart(2000) As Short
-			Dim commentEnd(2000) As Short
+			' Each span list has room for one span per character of the range.
+			Dim keyWordStart(pEnd - pStart + 1) As Integer
+			Dim keyWordEnd(pEnd - pStart + 1) As Integer
+			Dim lineStart(pEnd - pStart + 1) As Integer
+			Dim lineEnd(pEnd - pStart + 1) As Integer
+			Dim commentStart(pEnd - pStart + 1) As Integer
+			Dim commentEnd(pEnd - pStart + 1) As Integer
 			
-			Dim Cursor As Short
+			Dim Cursor As Integer
 			Dim Text As String
 			Dim Word As String
 			Dim Ch As String
@@ -149,25 +148,28 @@ Partial Friend Class frmTextControl
 			
 			'------- Parse the line character by character
 			Cursor = 1
-            While Cursor <= (pEnd - pStart + 1)
+            ' One step past the range closes a word or comment that runs to its end.
+            While Cursor <= Len(Text) + 1
                 Ch = Mid(Text, Cursor, 1)
 
                 ' Inside a "#" comment nothing is tested for keywords or quotes until the next
-                ' line break; the recorded span runs from "#" up to, not including, the break.
+                ' line break or the end of the range; the recorded span runs from "#" up to, not
+                ' including, the break.
                 If IsComment Then
                     'we are parsing a line comment
                     If Ch = Microsoft.VisualBasic.vbCrLf _
                     Or Ch = Microsoft.VisualBasic.Chr(13) _
                     Or Ch = Microsoft.VisualBasic.vbNewLine _
-                    Or Ch = Microsoft.VisualBasic.Chr(10) Then
+                    Or Ch = Microsoft.VisualBasic.Chr(10) _
+                    Or Ch = "" Then
                         'we hit the end of the line
                         IsComment = False
-                        lineStart(lineStartIndex) = CShort(pos)
+                        lineStart(lineStartIndex) = CInt(pos)
                         lineEnd(lineStartIndex) = Cursor
 
                         lineStartIndex = lineStartIndex + 1
                     End If
-                    Cursor = CShort(Cursor + 1)
+                    Cursor = CInt(Cursor + 1)
 
                 Else
                     ' Quoted text is kept in the comment arrays and later colored red; a "#"
@@ -177,13 +179,13 @@ Partial Friend Class frmTextControl
                         If Ch = Chr(34) Then
                             'if the char is " we are done with the string
                             IsQuoted = False
-                            commentStart(commentStartIndex) = CShort(pos)
+                            commentStart(commentStartIndex) = CInt(pos)
                             ' End is one past the closing quote, so the span covers both quotes.
                             ' Example: quotes at 1 and 4 give length 4.
-                            commentEnd(commentStartIndex) = CShort(Cursor + 1)
+                            commentEnd(commentStartIndex) = CInt(Cursor + 1)
                             commentStartIndex = commentStartIndex + 1
                         End If
-                        Cursor = CShort(Cursor + 1)
+                        Cursor = CInt(Cursor + 1)
                     Else
 
                         ' Letters, digits and, in code order, the characters from "[" to "`"
@@ -205,7 +207,7 @@ Partial Friend Class frmTextControl
                                     'we got a keyword
                                     'save information to this keyword
                                     'so we can colorize it later
-                                    keyWordStart(keyWordStartIndex) = CShort(pos)
+                                    keyWordStart(keyWordStartIndex) = CInt(pos)
                                     keyWordEnd(keyWordStartIndex) = Cursor
                                     keyWordStartIndex = keyWordStartIndex + 1
                                 End If
@@ -217,21 +219,21 @@ Partial Friend Class frmTextControl
                             ' pos marks the start of whichever word, comment or string is open;
                             ' only one is open at a time.
                             pos = Cursor
-                            Cursor = CShort(Cursor + 1)
+                            Cursor = CInt(Cursor + 1)
                             'if it is a string start...
                         ElseIf Ch = Chr(34) Then
                             IsQuoted = True
                             pos = Cursor
-                            Cursor = CShort(Cursor + 1)
+                            Cursor = CInt(Cursor + 1)
                             'if it is non-space...
                         Else
                             If Not IsDelimiter And Not IsDefining Then
                                 'start a new word
                                 IsDefining = True
                                 pos = Cursor
-                                Cursor = CShort(Cursor + 1)
+                                Cursor = CInt(Cursor + 1)
                             Else
-                                Cursor = CShort(Cursor + 1)
+                                Cursor = CInt(Cursor + 1)
                             End If
                         End If
                     End If
@@ -256,7 +258,7 @@ Partial Friend Class frmTextControl
                 .SelectionStart = IIf(pStart = 0, 0, pStart - 1) + keyWordStart(Cursor) - 1
                 .SelectionLength = keyWordEnd(Cursor) - keyWordStart(Cursor)
 				.SelectionColor = System.Drawing.Color.Blue
-                Cursor = CShort(Cursor + 1)
+                Cursor = CInt(Cursor + 1)
             End While
 
             Cursor = 0
@@ -264,7 +266,7 @@ Partial Friend Class frmTextControl
                 .SelectionStart = IIf(pStart = 0, 0, pStart - 1) + lineStart(Cursor) - 1
                 .SelectionLength = lineEnd(Cursor) - lineStart(Cursor)
 				.SelectionColor = System.Drawing.Color.Green
-                Cursor = CShort(Cursor + 1)
+                Cursor = CInt(Cursor + 1)
             End While
 
             Cursor = 0
@@ -272,7 +274,7 @@ Partial Friend Class frmTextControl
                 .SelectionStart = IIf(pStart = 0, 0, pStart - 1) + commentStart(Cursor) - 1
                 .SelectionLength = commentEnd(Cursor) - commentStart(Cursor)
 				.SelectionColor = System.Drawing.Color.Red
-                Cursor = CShort(Cursor + 1)
+                Cursor = CInt(Cursor + 1)
             End While
 			
 		End With
@@ -686,7 +688,7 @@ Partial Friend Class frmTextControl
             End If
         Loop
         ' With no earlier line the caret is on the first row, and its index is the column.
-        If newCursorPos <= 0 Then newColPos = richTextFile.SelectionStart
+        If newRowPos = 0 Then newColPos = richTextFile.SelectionStart
 
         lblStatus.Text = " Row:" & CStr(newRowPos + 1) & " Col:" & CStr(newColPos + 1) & " "
 
@@ -705,9 +707,9 @@ ErrHandler:
     Private Sub richTextInput_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles richTextInput.KeyPress
 
         ' HandleKeyPress gets the code ByRef; setting it to 0 there would swallow the key.
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
         HandleKeyPress("Input", KeyAscii)
-        eventArgs.KeyChar = Chr(KeyAscii)
+        eventArgs.KeyChar = ChrW(KeyAscii)
         If KeyAscii = 0 Then
             eventArgs.Handled = True
         End If
@@ -723,9 +725,9 @@ ErrHandler:
 	
 	Private Sub richTextScript_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles richTextScript.KeyPress
 		
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
 		HandleKeyPress("Script", KeyAscii)
-		eventArgs.KeyChar = Chr(KeyAscii)
+		eventArgs.KeyChar = ChrW(KeyAscii)
 		If KeyAscii = 0 Then 
 			eventArgs.Handled = True
 		End If
@@ -733,9 +735,9 @@ ErrHandler:
 	
 	Private Sub richTextOutput_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles richTextOutput.KeyPress
 		
-		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
+		Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
 		HandleKeyPress("Output", KeyAscii)
-		eventArgs.KeyChar = Chr(KeyAscii)
+		eventArgs.KeyChar = ChrW(KeyAscii)
 		If KeyAscii = 0 Then 
 			eventArgs.Handled = True
 		End If
@@ -756,7 +758,7 @@ ErrHandler:
 		
 	End Sub
 	
-	Private Sub HandleKeyPress(ByRef fileType As String, ByRef KeyAscii As Short)
+	Private Sub HandleKeyPress(ByRef fileType As String, ByRef KeyAscii As Integer)
 		
 		' Ctrl+A, Ctrl+B and Ctrl+C arrive as codes 1, 2 and 3 and do not mark the file changed.
 		If Not (KeyAscii = 1 Or KeyAscii = 2 Or KeyAscii = 3) Then

@@ -208,8 +208,11 @@ Friend Class mdiEvbelio
         End If
 
         'UPGRADE_WARNING(La propiedad My.Computer.Clipboard.ClearData no tiene clave en Visual Basic .NET. Haga clic aquí para obtener más información.)
-        My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetText(richText.SelectedText)
+        ' With nothing selected the clipboard keeps what it holds.
+        If richText.SelectedText <> "" Then
+            My.Computer.Clipboard.Clear()
+            My.Computer.Clipboard.SetText(richText.SelectedText)
+        End If
     End Sub
 	
 	
@@ -243,8 +246,10 @@ Friend Class mdiEvbelio
             End Select
 
             'UPGRADE_WARNING(La propiedad My.Computer.Clipboard.ClearData no tiene clave en Visual Basic .NET. Haga clic aquí para obtener más información.)
-            My.Computer.Clipboard.Clear()
-            My.Computer.Clipboard.SetText(richText.SelectedText)
+            If richText.SelectedText <> "" Then
+                My.Computer.Clipboard.Clear()
+                My.Computer.Clipboard.SetText(richText.SelectedText)
+            End If
             ' The selection is cleared only after SetText has taken it, so the text is on the
             ' clipboard before it leaves the box.
             richText.SelectedText = ""

@@ -37,6 +37,7 @@ Module modMain
 
     Public Declare Function OpenProcess Lib "kernel32" (ByVal dwDesiredAccess As Integer, ByVal bInheritHandle As Integer, ByVal dwProcessId As Integer) As Integer
     Public Declare Function GetExitCodeProcess Lib "kernel32" (ByVal hProcess As Integer, ByRef lpExitCode As Integer) As Integer
+    Public Declare Function CloseHandle Lib "kernel32" (ByVal hObject As Integer) As Integer
     Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     Public Declare Sub SetWindowPos Lib "User32" (ByVal hWnd As Integer, ByVal hWndInsertAfter As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer)
 
@@ -61,6 +62,7 @@ Module modMain
                 Sleep(100)
             Loop While RetVal = STILL_ACTIVE
         End If
+        CloseHandle(PIDofShellCall)
 L0:
         Exit Sub
 ' Errors are reported and then swallowed, so callers continue even if the process never started.
@@ -145,20 +147,17 @@ L2:
     Sub inputClose()
         inputNew()
 
-        inputFileChanged = False
         SetTabCaption("Input")
     End Sub
 
     Sub scriptClose()
         scriptNew()
 
-        scriptFileChanged = False
         SetTabCaption("Script")
     End Sub
     Sub outputClose()
         outputNew()
 
-        outputFileChanged = False
         SetTabCaption("Output")
     End Sub
     ''' <summary>
@@ -245,6 +244,8 @@ L2:
             End If
         End If
 
+        ' A cancelled or failed open keeps the current file's name with its text.
+        Dim previousFileName As String = inputfilename
         If paramInputFilename = "" Then
             mdiEvbelio.commdlgOpen.FileName = ""
             mdiEvbelio.commdlgOpen.Filter = "EvbeLio Input File| *.*"
@@ -254,7 +255,7 @@ L2:
             inputfilename = paramInputFilename
         End If
 
-        If inputfilename = "" Then Exit Sub
+        If inputfilename = "" Then inputfilename = previousFileName : Exit Sub
 
         fs = CreateObject("Scripting.FileSystemObject")
 
@@ -296,6 +297,7 @@ L2:
 
         Exit Sub
 BadOpen:
+        inputfilename = previousFileName
         frmLoading.Visible = False
         If Err.Number = 32755 Then Exit Sub 'File selection was cancelled
         MsgBox("Action failed")
@@ -346,12 +348,11 @@ BadSave:
         mdiEvbelio.commdlgSave.Filter = "Evbelio Input File| *.*"
         mdiEvbelio.commdlgSave.ShowDialog()
 
-        inputfilename = mdiEvbelio.commdlgSave.FileName
-
-        If inputfilename = "" Then
+        If mdiEvbelio.commdlgSave.FileName = "" Then
             inputSaveAs = False
             Exit Function
         End If
+        inputfilename = mdiEvbelio.commdlgSave.FileName
 
         fs = CreateObject("Scripting.FileSystemObject")
 
@@ -433,6 +434,8 @@ BadSave:
             End If
         End If
 
+        ' A cancelled or failed open keeps the current file's name with its text.
+        Dim previousFileName As String = scriptFileName
         If paramScriptFileName = "" Then
             mdiEvbelio.commdlgOpen.FileName = ""
             mdiEvbelio.commdlgOpen.Filter = "EvbeLio Script File| *.*"
@@ -442,7 +445,7 @@ BadSave:
             scriptFileName = paramScriptFileName
         End If
 
-        If scriptFileName = "" Then Exit Sub
+        If scriptFileName = "" Then scriptFileName = previousFileName : Exit Sub
 
         fs = CreateObject("Scripting.FileSystemObject")
         If Dir(scriptFileName) = "" Then GoTo BadOpen
@@ -457,6 +460,7 @@ BadSave:
         setScriptMenuOnFileOpen()
         Exit Sub
 BadOpen:
+        scriptFileName = previousFileName
         If Err.Number = 32755 Then Exit Sub 'File selection was cancelled
         MsgBox("Action failed")
 
@@ -524,12 +528,11 @@ BadSave:
         mdiEvbelio.commdlgSave.Filter = "Evbelio Script File| *.*"
         mdiEvbelio.commdlgSave.ShowDialog()
 
-        scriptFileName = mdiEvbelio.commdlgSave.FileName
-
-        If scriptFileName = "" Then
+        If mdiEvbelio.commdlgSave.FileName = "" Then
             scriptSaveAs = False
             Exit Function
         End If
+        scriptFileName = mdiEvbelio.commdlgSave.FileName
 
         fs = CreateObject("Scripting.FileSystemObject")
 
@@ -606,6 +609,8 @@ BadSave:
             End If
         End If
 
+        ' A cancelled or failed open keeps the current file's name with its text.
+        Dim previousFileName As String = outputFileName
         If paramOutputFileName = "" Then
             mdiEvbelio.commdlgOpen.FileName = ""
             mdiEvbelio.commdlgOpen.Filter = "EvbeLio Output File| *.*"
@@ -615,7 +620,7 @@ BadSave:
             outputFileName = paramOutputFileName
         End If
 
-        If outputFileName = "" Then Exit Sub
+        If outputFileName = "" Then outputFileName = previousFileName : Exit Sub
 
         fs = CreateObject("Scripting.FileSystemObject")
         If Dir(outputFileName) = "" Then GoTo BadOpen
@@ -629,6 +634,7 @@ BadSave:
         setOutputMenuOnFileOpen()
         Exit Sub
 BadOpen:
+        outputFileName = previousFileName
         If Err.Number = 32755 Then Exit Sub 'File selection was cancelled
         MsgBox("Action failed")
     End Sub
@@ -674,12 +680,11 @@ BadSave:
         mdiEvbelio.commdlgSave.Filter = "Evbelio Output File| *.*"
         mdiEvbelio.commdlgSave.ShowDialog()
 
-        outputFileName = mdiEvbelio.commdlgSave.FileName
-
-        If outputFileName = "" Then
+        If mdiEvbelio.commdlgSave.FileName = "" Then
             outputSaveAs = False
             Exit Function
         End If
+        outputFileName = mdiEvbelio.commdlgSave.FileName
 
         fs = CreateObject("Scripting.FileSystemObject")
 
@@ -809,7 +814,7 @@ BadSave:
             cmdFilename = inputfilename
         End If
 
-        If scriptFileChanged Then
+        If scriptFileChanged Or scriptFileName = "" Then
             cmdScriptFilename = wdir & "\" & tmpFileName & ".igc"
             If Dir(cmdScriptFilename) <> "" Then
                 thisString = fs.OpenTextFile(cmdScriptFilename, 2)
@@ -1009,10 +1014,10 @@ InvalidKey:
         ret += AddFontResource(My.Application.Info.DirectoryPath & "\..\fonts\consolaz.ttf")
 
         Dim cresult As Integer
-        ' WM_FONTCHANGE is broadcast only if at least one font was added. SMTO_NORMAL with a 2000
-        ' ms timeout keeps an unresponsive window from stalling startup for long.
+        ' WM_FONTCHANGE is broadcast only if at least one font was added. SMTO_ABORTIFHUNG with a
+        ' 2000 ms timeout keeps an unresponsive window from stalling startup for long.
         If ret > 0 Then
-            SendMessageTimeout(HWND_BROADCAST, WM_FONTCHANGE, 0, 0, SMTO_NORMAL, 2000, cresult)
+            SendMessageTimeout(HWND_BROADCAST, WM_FONTCHANGE, 0, 0, SMTO_ABORTIFHUNG, 2000, cresult)
         End If
 
         Dim timeLimit As Short
@@ -1209,6 +1214,8 @@ InitError:
                         posn = InStr(posn + 1, richText.Text, searchString, CompareMethod.Text)
                     End If
                 Else
+                    ' Nothing is left before the caret to search.
+                    If richText.SelectionStart < replaceLength Then Exit Do
                     posn = BiggerInt(richText.SelectionStart - replaceLength, 0)
                     If matchCase = 1 Then
                         posn = InStrRev(richText.Text, searchString, posn + 1, CompareMethod.Binary)
@@ -1222,9 +1229,9 @@ InitError:
                     richText.SelectionStart = BiggerInt(0, posn - 1)
                     richText.SelectionLength = Len(searchString)
                     richText.SelectedText = replaceString
-                    ' Later upward searches step back by the replacement's length, so they begin
-                    ' before the text just inserted.
-                    replaceLength = Len(replaceString)
+                    ' Later upward searches step back over the replacement and one character more,
+                    ' so a match must end before the text just inserted.
+                    replaceLength = Len(replaceString) + 1
                     replaceOccurred = True
                 Else
                     LoopReplaceAll = False

@@ -1,5 +1,5 @@
-/* Stand-in for the five Windows DLL functions that modMain declares (kernel32 OpenProcess,
- * GetExitCodeProcess and Sleep; gdi32 AddFontResourceA; User32 SendMessageTimeoutA), which
+/* Stand-in for the six Windows DLL functions that modMain declares (kernel32 OpenProcess,
+ * GetExitCodeProcess, CloseHandle and Sleep; gdi32 AddFontResourceA; User32 SendMessageTimeoutA), which
  * don't exist under Mono. src/App.config maps those DLL names to this library for Evbelio.exe. */
 #include <signal.h>
 #include <stdio.h>
@@ -10,6 +10,9 @@
 
 /* The handle is the process id itself. */
 int OpenProcess(int access, int inherit, int pid) { return pid; }
+
+/* A process id holds nothing to release. */
+int CloseHandle(int handle) { return 1; }
 
 /* 259 while the process runs; 0 once it has ended (a zombie counts as ended). */
 int GetExitCodeProcess(int pid, int *code)
