@@ -31,10 +31,14 @@ Public Class BatchScreenTests
                                      batch.cmdProcess.PerformClick()
                                      Assert.Equal({"Done", "Done"}, Statuses(batch.lstFiles))
                                      Assert.Equal({"a.txt", "c.txt"}, batch.lstFiles.Items.Cast(Of ListViewItem).Select(Function(row) row.SubItems(1).Text).ToArray())
+                                     ' A failed check, then Cancel, keeps the single file.
+                                     batch.cmdOutOptions.PerformClick()
+                                     Assert.Equal("SINGLE", batch.outFileSingleMultiple)
                                      batch.lstFiles.Items(0).Selected = True
                                      batch.cmdOutputView.PerformClick()
                                      batch.Close()
-                                 End Sub, "file:" & a, "file:" & b, "file:" & c, "file:" & script, "optSingleFile", "cmdSelectFile", "file:" & combined, "OK", "Cancel")
+                                 End Sub, "file:" & a, "file:" & b, "file:" & c, "file:" & script, "optSingleFile", "cmdSelectFile", "file:" & combined, "OK",
+                                 "optMultipleFiles", "optSelectFolder", "OK", "OK", "Cancel", "Cancel")
         Assert.Equal("alpha" & Environment.NewLine & "gamma" & Environment.NewLine, File.ReadAllText(combined))
         Assert.EndsWith("all.txt", shown.Last())
     End Sub
@@ -59,6 +63,11 @@ Public Class BatchScreenTests
                          batch.cmdProcess.PerformClick()
                          Assert.Equal({"Error"}, Statuses(batch.lstFiles))
                          Assert.Contains("no statements", File.ReadAllText(batch.lstFiles.Items(0).SubItems(5).Text.Replace("\", "/")))
+                         ' Into one combined file, a row with no output adds nothing.
+                         batch.outFileSingleMultiple = "SINGLE"
+                         batch.outFileSingleName = Path.Combine(folder, "all.txt")
+                         batch.cmdProcess.PerformClick()
+                         Assert.Equal({"Error"}, Statuses(batch.lstFiles))
                          batch.Close()
                      End Sub, "file:" & input, "file:" & script)
         Assert.Equal("data" & vbLf, File.ReadAllText(input))

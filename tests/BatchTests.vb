@@ -86,15 +86,21 @@ Public Class ExtractionTests
     <Fact>
     Public Sub OpeningAPdfPutsItsTextInTheInputTab()
         UI.StartProgram()
-        Dim pdf As String = Path.Combine(UI.NewFolder(), "invoice.PDF")
+        Dim folder = UI.NewFolder()
+        Dim pdf As String = Path.Combine(folder, "invoice.PDF"), missing As String = Path.Combine(folder, "missing.pdf")
         WritePdf(pdf, "Invoice 42 total 100")
         Dim shown = UI.Answering(Sub()
                                      ProgramState.ForgetChanges()
                                      modMain.inputOpen(pdf)
                                      Assert.Equal("Invoice 42 total 100", UI.Forms.frmTextControl.richTextInput.Text.Trim())
                                      Assert.EndsWith(".pdftext", modMain.inputfilename)
+                                     ' A missing file leaves the open text with its own name.
+                                     modMain.inputOpen(missing)
+                                     Assert.EndsWith(".pdftext", modMain.inputfilename)
+                                     modMain.inputSave()
                                  End Sub)
-        Assert.Empty(shown)
+        Assert.Equal({"Action failed"}, shown.ToArray())
+        Assert.False(File.Exists(missing))
     End Sub
 
 End Class

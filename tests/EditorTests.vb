@@ -58,13 +58,23 @@ Public Class EditorTests
                                      Type(editor.richTextInput, "keep me")
                                      modMain.inputNew()
                                      Assert.Equal("keep me", editor.richTextInput.Text)
+                                     Dim main = UI.Forms.mdiEvbelio
+                                     modMain.scriptFileChanged = True
+                                     modMain.outputFileChanged = True
+                                     main.mnuInputClose.PerformClick()
+                                     main.mnuScriptClose.PerformClick()
+                                     main.mnuOutputClose.PerformClick()
+                                     Assert.Equal({True, True, True}, {modMain.inputFileChanged, modMain.scriptFileChanged, modMain.outputFileChanged})
+                                     modMain.scriptFileChanged = False
+                                     modMain.outputFileChanged = False
                                      UI.Forms.mdiEvbelio.Close()
                                      Assert.True(UI.Forms.mdiEvbelio.Visible)
                                      Assert.True(modMain.inputFileChanged)
                                      ProgramState.ForgetChanges()
-                                 End Sub, "Yes", "Cancel", "Yes", "Cancel")
-        Assert.Equal(4, shown.Count)
-        Assert.Equal("Do you want to save the input file?", shown(2))
+                                 End Sub, "Yes", "Cancel", "Cancel", "Cancel", "Cancel", "Yes", "Cancel")
+        Assert.Equal(7, shown.Count)
+        Assert.Equal("Do you want to save the output file already open?", shown(4))
+        Assert.Equal("Do you want to save the input file?", shown(5))
     End Sub
 
     <Fact>
@@ -95,6 +105,22 @@ Public Class EditorTests
                    Assert.Equal(Color.Red.ToArgb(), script.SelectionColor.ToArgb())
                    script.Select(22, 6)
                    Assert.Equal(Color.Green.ToArgb(), script.SelectionColor.ToArgb())
+                   ' A keyword, then a comment, typed at the very end of the text.
+                   script.Select(script.TextLength, 0)
+                   script.SelectedText = vbLf & "size"
+                   UI.Raise(script, "OnKeyUp", New KeyEventArgs(Keys.E))
+                   script.Select(script.TextLength - 4, 4)
+                   Assert.Equal(Color.Blue.ToArgb(), script.SelectionColor.ToArgb())
+                   script.Select(script.TextLength, 0)
+                   script.SelectedText = " # end"
+                   UI.Raise(script, "OnKeyUp", New KeyEventArgs(Keys.D))
+                   script.Select(script.TextLength - 5, 5)
+                   Assert.Equal(Color.Green.ToArgb(), script.SelectionColor.ToArgb())
+                   ' Over 32767 characters and 2001 keywords.
+                   script.Text = String.Concat(Enumerable.Repeat("Line" & Space(12) & vbLf, 2100))
+                   editor.formatKeywords()
+                   script.Select(script.TextLength - 17, 4)
+                   Assert.Equal(Color.Blue.ToArgb(), script.SelectionColor.ToArgb())
                    ProgramState.ForgetChanges()
                End Sub)
     End Sub
@@ -120,7 +146,12 @@ Public Class EditorTests
                    UI.Forms.frmError.Activate()
                    main.mnuCopy.PerformClick()
                    Assert.Equal("error", Clipboard.GetText())
+                   ' With nothing selected, Copy and Cut leave the clipboard as it is.
+                   UI.Forms.frmError.richTextError.Select(0, 0)
+                   main.mnuCopy.PerformClick()
                    editor.Activate()
+                   main.mnuCut.PerformClick()
+                   Assert.Equal("error", Clipboard.GetText())
                    ProgramState.ForgetChanges()
                End Sub)
     End Sub
@@ -135,6 +166,10 @@ Public Class EditorTests
                          Dim box = editor.richTextOutput
                          box.Text = "Total one total two TOTAL"
                          box.Select(0, 0)
+                         ' A typed character outside the ANSI code page reaches the search box as it is.
+                         Dim typed As New KeyPressEventArgs(ChrW(1078))
+                         UI.Raise(UI.Forms.frmFind.txtSearch, "OnKeyPress", typed)
+                         Assert.Equal(ChrW(1078), typed.KeyChar)
                          UI.Forms.frmFind.txtSearch.Text = "total"
                          main.mnuFind.PerformClick()
                          Assert.Equal(0, box.SelectionStart)
@@ -165,11 +200,14 @@ Public Class EditorTests
                          editor.Activate()
                          editor.tabFiles.SelectedIndex = 0
                          Dim box = editor.richTextInput
-                         box.Text = "cat cat cat Cat"
-                         box.Select(4, 0)
-                         UI.Forms.frmReplace.txtSearch.Text = "cat"
-                         UI.Forms.frmReplace.txtReplace.Text = "dog"
-                         main.mnuReplace.PerformClick()
+                         Dim replaceFrom = Sub(text As String, caret As Integer, search As String, replacement As String)
+                                               box.Text = text
+                                               box.Select(caret, 0)
+                                               UI.Forms.frmReplace.txtSearch.Text = search
+                                               UI.Forms.frmReplace.txtReplace.Text = replacement
+                                               main.mnuReplace.PerformClick()
+                                           End Sub
+                         replaceFrom("cat cat cat Cat", 4, "cat", "dog")
                          Assert.Equal("cat dog cat Cat", box.Text)
                          Assert.Equal("*Input ", Caption(0))
                          UI.Raise(box, "OnKeyUp", New KeyEventArgs(Keys.F5))
@@ -177,8 +215,11 @@ Public Class EditorTests
                          box.Select(4, 0)
                          main.mnuReplace.PerformClick()
                          Assert.Equal("cat dog dog dog", box.Text)
+                         ' Upward, a replacement that starts with the searched text is not searched again.
+                         replaceFrom("a a", 3, "a", "ab")
+                         Assert.Equal("ab ab", box.Text)
                          ProgramState.ForgetChanges()
-                     End Sub, "Replace", "optAll", "chkCaseSensitive", "Replace")
+                     End Sub, "Replace", "optAll", "chkCaseSensitive", "Replace", "optUp", "optAll", "Replace")
     End Sub
 
     <Fact>
@@ -192,6 +233,8 @@ Public Class EditorTests
                    Assert.Equal(" Row:2 Col:4 ", editor.lblInputCursor.Text)
 
                    Dim strip = UI.Forms.frmResizeHorizontal, errors = UI.Forms.frmError, sections = UI.Forms.frmSection
+                   Dim panes() As Form = {editor, strip, errors, UI.Forms.frmResizeVertical, sections}
+                   Dim layout() As Rectangle = panes.Select(Function(pane) pane.Bounds).ToArray()
                    Dim top As Integer = editor.Height, errorTop As Integer = errors.Top, errorWidth As Integer = errors.Width
                    UI.Raise(strip, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 2, 0))
                    UI.Raise(strip, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 10, -18, 0))
@@ -200,6 +243,13 @@ Public Class EditorTests
                    Assert.Equal(top - 20, editor.Height)
                    Assert.Equal(errorTop - 20, errors.Top)
                    Assert.Equal(errorTop - 20, sections.Top)
+                   ' Dragged up past the top, the panes follow the strip, not the mouse.
+                   Dim stripTop As Integer = strip.Top, errorHeight As Integer = errors.Height
+                   UI.Raise(strip, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 2, 0))
+                   UI.Raise(strip, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 10, -stripTop - 50, 0))
+                   UI.Raise(strip, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 10, -stripTop - 60, 0))
+                   UI.Raise(strip, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, -stripTop - 60, 0))
+                   Assert.Equal(errorHeight + stripTop, errors.Height)
 
                    Dim bar = UI.Forms.frmResizeVertical
                    Dim sectionLeft As Integer = sections.Left
@@ -208,6 +258,17 @@ Public Class EditorTests
                    UI.Raise(bar, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 32, 10, 0))
                    Assert.Equal(errorWidth + 30, errors.Width)
                    Assert.Equal(sectionLeft + 30, sections.Left)
+                   Dim barLeft As Integer = bar.Left
+                   sectionLeft = sections.Left
+                   UI.Raise(bar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 10, 0))
+                   UI.Raise(bar, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, -barLeft - 50, 10, 0))
+                   UI.Raise(bar, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, -barLeft - 60, 10, 0))
+                   UI.Raise(bar, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, -barLeft - 60, 10, 0))
+                   Assert.Equal(sectionLeft - barLeft, sections.Left)
+                   ' The panes go back where they were for the other tests.
+                   For i As Integer = 0 To panes.Length - 1
+                       panes(i).Bounds = layout(i)
+                   Next
                End Sub)
     End Sub
 
