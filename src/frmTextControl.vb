@@ -164,12 +164,12 @@ Partial Friend Class frmTextControl
                     Or Ch = "" Then
                         'we hit the end of the line
                         IsComment = False
-                        lineStart(lineStartIndex) = CInt(pos)
+                        lineStart(lineStartIndex) = pos
                         lineEnd(lineStartIndex) = Cursor
 
                         lineStartIndex = lineStartIndex + 1
                     End If
-                    Cursor = CInt(Cursor + 1)
+                    Cursor = Cursor + 1
 
                 Else
                     ' Quoted text is kept in the comment arrays and later colored red; a "#"
@@ -179,13 +179,13 @@ Partial Friend Class frmTextControl
                         If Ch = Chr(34) Then
                             'if the char is " we are done with the string
                             IsQuoted = False
-                            commentStart(commentStartIndex) = CInt(pos)
+                            commentStart(commentStartIndex) = pos
                             ' End is one past the closing quote, so the span covers both quotes.
                             ' Example: quotes at 1 and 4 give length 4.
-                            commentEnd(commentStartIndex) = CInt(Cursor + 1)
+                            commentEnd(commentStartIndex) = Cursor + 1
                             commentStartIndex = commentStartIndex + 1
                         End If
-                        Cursor = CInt(Cursor + 1)
+                        Cursor = Cursor + 1
                     Else
 
                         ' Letters, digits and, in code order, the characters from "[" to "`"
@@ -207,7 +207,7 @@ Partial Friend Class frmTextControl
                                     'we got a keyword
                                     'save information to this keyword
                                     'so we can colorize it later
-                                    keyWordStart(keyWordStartIndex) = CInt(pos)
+                                    keyWordStart(keyWordStartIndex) = pos
                                     keyWordEnd(keyWordStartIndex) = Cursor
                                     keyWordStartIndex = keyWordStartIndex + 1
                                 End If
@@ -219,21 +219,21 @@ Partial Friend Class frmTextControl
                             ' pos marks the start of whichever word, comment or string is open;
                             ' only one is open at a time.
                             pos = Cursor
-                            Cursor = CInt(Cursor + 1)
+                            Cursor = Cursor + 1
                             'if it is a string start...
                         ElseIf Ch = Chr(34) Then
                             IsQuoted = True
                             pos = Cursor
-                            Cursor = CInt(Cursor + 1)
+                            Cursor = Cursor + 1
                             'if it is non-space...
                         Else
                             If Not IsDelimiter And Not IsDefining Then
                                 'start a new word
                                 IsDefining = True
                                 pos = Cursor
-                                Cursor = CInt(Cursor + 1)
+                                Cursor = Cursor + 1
                             Else
-                                Cursor = CInt(Cursor + 1)
+                                Cursor = Cursor + 1
                             End If
                         End If
                     End If
@@ -258,7 +258,7 @@ Partial Friend Class frmTextControl
                 .SelectionStart = IIf(pStart = 0, 0, pStart - 1) + keyWordStart(Cursor) - 1
                 .SelectionLength = keyWordEnd(Cursor) - keyWordStart(Cursor)
 				.SelectionColor = System.Drawing.Color.Blue
-                Cursor = CInt(Cursor + 1)
+                Cursor = Cursor + 1
             End While
 
             Cursor = 0
@@ -266,7 +266,7 @@ Partial Friend Class frmTextControl
                 .SelectionStart = IIf(pStart = 0, 0, pStart - 1) + lineStart(Cursor) - 1
                 .SelectionLength = lineEnd(Cursor) - lineStart(Cursor)
 				.SelectionColor = System.Drawing.Color.Green
-                Cursor = CInt(Cursor + 1)
+                Cursor = Cursor + 1
             End While
 
             Cursor = 0
@@ -274,7 +274,7 @@ Partial Friend Class frmTextControl
                 .SelectionStart = IIf(pStart = 0, 0, pStart - 1) + commentStart(Cursor) - 1
                 .SelectionLength = commentEnd(Cursor) - commentStart(Cursor)
 				.SelectionColor = System.Drawing.Color.Red
-                Cursor = CInt(Cursor + 1)
+                Cursor = Cursor + 1
             End While
 			
 		End With

@@ -1216,7 +1216,7 @@ InitError:
                 Else
                     ' Nothing is left before the caret to search.
                     If richText.SelectionStart < replaceLength Then Exit Do
-                    posn = BiggerInt(richText.SelectionStart - replaceLength, 0)
+                    posn = richText.SelectionStart - replaceLength
                     If matchCase = 1 Then
                         posn = InStrRev(richText.Text, searchString, posn + 1, CompareMethod.Binary)
                     Else
