@@ -81,7 +81,7 @@ err_cancelled:
 
     Private Sub cmdSelectFolder_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSelectFolder.Click
         Dim shlApp As Object = CreateObject("Shell.Application")
-        shlFolder = shlApp.BrowseForFolder(Me.Handle.ToInt32, "Select a Directory", 1)
+        shlFolder = shlApp.BrowseForFolder(Me.Handle.ToInt32, "Select a Directory", BIF_RETURNONLYFSDIRS)
         ' BrowseForFolder returns Nothing on cancel, so the current folder text is kept.
         If shlFolder Is Nothing Then Exit Sub
         ' Self.Path is the file system path of the chosen folder item.

@@ -72,7 +72,7 @@ Friend Class frmMultiScriptOptions
 		' Late-bound Shell call, which needs Option Strict Off; Nothing means the user cancelled,
 		' so the old path stays.
 		shlFolder = sho.BrowseForFolder( _
-		Me.Handle.ToInt32, "Select a Directory", &H1)
+		Me.Handle.ToInt32, "Select a Directory", BIF_RETURNONLYFSDIRS)
 		
 		If Not shlFolder Is Nothing Then
 			txtFolder.Text = shlFolder.Self.Path

@@ -838,15 +838,15 @@ ErrHandler:
         Dim dbRichText As Object
         Dim dbTextCursor As Integer
 
-        If KeyCode = 114 Then 'F3
+        If KeyCode = Keys.F3 Then
             mdiEvbelio.mnuFindNext_Click(Nothing, New System.EventArgs())
-        ElseIf KeyCode = 116 Then 'F5
+        ElseIf KeyCode = Keys.F5 Then
             mdiEvbelio.mnuReplaceNext_Click(Nothing, New System.EventArgs())
         Else
             If fileType = "Input" Then
                 setPositionLabel(richTextInput, lblInputCursor)
                 ' Delete raises no KeyPress, so it is caught here to mark the file changed.
-                If KeyCode = 46 And inputFileChanged = False Then
+                If KeyCode = Keys.Delete And inputFileChanged = False Then
                     inputFileChanged = True
                     SetTabCaption("Input")
                 End If
@@ -854,7 +854,7 @@ ErrHandler:
             ElseIf fileType = "Script" Then
 
                 setPositionLabel(richTextScript, lblScriptCursor)
-                If KeyCode = 46 And scriptFileChanged = False Then
+                If KeyCode = Keys.Delete And scriptFileChanged = False Then
                     scriptFileChanged = True
                     SetTabCaption("Script")
 
@@ -862,7 +862,7 @@ ErrHandler:
 
             ElseIf fileType = "Output" Then
                 setPositionLabel(richTextOutput, lblOutputCursor)
-                If KeyCode = 46 And outputFileChanged = False Then
+                If KeyCode = Keys.Delete And outputFileChanged = False Then
                     outputFileChanged = True
                     SetTabCaption("Output")
 

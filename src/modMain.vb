@@ -1115,13 +1115,13 @@ InitError:
         Dim searchStart As Object
         Dim searchString As String
         Dim searchDirDown As Boolean
-        Dim matchCase As Short
+        Dim matchCase As CheckState
         searchDirDown = frmFind.optDown.Checked
 
         searchString = frmFind.txtSearch.Text
-        ' Only CheckState 1 (Checked) gives a case-sensitive search. Any other state compares as
+        ' Only CheckState.Checked gives a case-sensitive search. Any other state compares as
         ' text.
-        matchCase = CType(frmFind.chkCaseSensitive.CheckState, Short)
+        matchCase = frmFind.chkCaseSensitive.CheckState
 
         ' InStr and InStrRev are 1-based and SelectionStart is 0-based, hence the +1 when
         ' searching and the -1 when selecting.
@@ -1129,7 +1129,7 @@ InitError:
             ' Searching starts after the current selection, so repeated Find moves on to the next
             ' match.
             searchStart = richText.SelectionStart + richText.SelectionLength
-            If matchCase = 1 Then
+            If matchCase = CheckState.Checked Then
                 searchStart = InStr(searchStart + 1, richText.Text, searchString, CompareMethod.Binary)
             Else
                 searchStart = InStr(searchStart + 1, richText.Text, searchString, CompareMethod.Text)
@@ -1137,7 +1137,7 @@ InitError:
 
         Else
             searchStart = BiggerInt(richText.SelectionStart - 1, 0)
-            If matchCase = 1 Then
+            If matchCase = CheckState.Checked Then
                 searchStart = InStrRev(richText.Text, searchString, searchStart + 1, CompareMethod.Binary)
             Else
                 searchStart = InStrRev(richText.Text, searchString, searchStart + 1, CompareMethod.Text)
@@ -1158,7 +1158,7 @@ InitError:
     ''' </summary>
     Sub ReplaceText(ByRef richText As System.Windows.Forms.RichTextBox)
         Dim searchString, replaceString As String
-        Dim matchCase As Short
+        Dim matchCase As CheckState
         Dim searchDirDown As Boolean
         Dim replaceAllStatus As Boolean
         Dim replaceOccurred As Boolean
@@ -1169,7 +1169,7 @@ InitError:
 
         searchDirDown = frmReplace.optDown.Checked
         searchString = frmReplace.txtSearch.Text
-        matchCase = CType(frmReplace.chkCaseSensitive.CheckState, Short)
+        matchCase = frmReplace.chkCaseSensitive.CheckState
         replaceString = frmReplace.txtReplace.Text
         replaceAllStatus = frmReplace.optAll.Checked
         ' Starts at 1 so the first upward search begins one character before the caret, as in
@@ -1179,14 +1179,14 @@ InitError:
         If (replaceAllStatus = False) Then
             If searchDirDown Then
                 posn = richText.SelectionStart + richText.SelectionLength
-                If matchCase = 1 Then
+                If matchCase = CheckState.Checked Then
                     posn = InStr(posn + 1, richText.Text, searchString, CompareMethod.Binary)
                 Else
                     posn = InStr(posn + 1, richText.Text, searchString, CompareMethod.Text)
                 End If
             Else
                 posn = BiggerInt(richText.SelectionStart - replaceLength, 0)
-                If matchCase = 1 Then
+                If matchCase = CheckState.Checked Then
                     posn = InStrRev(richText.Text, searchString, posn + 1, CompareMethod.Binary)
                 Else
                     posn = InStrRev(richText.Text, searchString, posn + 1, CompareMethod.Text)
@@ -1208,7 +1208,7 @@ InitError:
             Do While LoopReplaceAll = True
                 If searchDirDown Then
                     posn = richText.SelectionStart + richText.SelectionLength
-                    If matchCase = 1 Then
+                    If matchCase = CheckState.Checked Then
                         posn = InStr(posn + 1, richText.Text, searchString, CompareMethod.Binary)
                     Else
                         posn = InStr(posn + 1, richText.Text, searchString, CompareMethod.Text)
@@ -1217,7 +1217,7 @@ InitError:
                     ' Nothing is left before the caret to search.
                     If richText.SelectionStart < replaceLength Then Exit Do
                     posn = richText.SelectionStart - replaceLength
-                    If matchCase = 1 Then
+                    If matchCase = CheckState.Checked Then
                         posn = InStrRev(richText.Text, searchString, posn + 1, CompareMethod.Binary)
                     Else
                         posn = InStrRev(richText.Text, searchString, posn + 1, CompareMethod.Text)
