@@ -85,7 +85,7 @@ err_cancelled:
         ' BrowseForFolder returns Nothing on cancel, so the current folder text is kept.
         If shlFolder Is Nothing Then Exit Sub
         ' Self.Path is the file system path of the chosen folder item.
-        txtFolder.Text = CStr(CObj(shlFolder).Self.Path)
+        txtFolder.Text = shlFolder.Self.Path
     End Sub
 
     Private Sub frmMultiOutOptions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -139,13 +139,13 @@ err_cancelled:
     Private Sub optInputFilename_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optInputFilename.CheckedChanged
         ' CheckedChanged fires for the button being unchecked as well, so only the newly checked
         ' one acts.
-        If CBool(eventSender.Checked) = True Then
+        If eventSender.Checked = True Then
             setPrefixSuffix()
         End If
     End Sub
 
     Private Sub optInputFolder_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optInputFolder.CheckedChanged
-        If CBool(eventSender.Checked) = True Then
+        If eventSender.Checked = True Then
             ' Same order as on load: the name option may change before the text boxes are enabled.
             setInputFileOption()
             setFolderControl()
@@ -166,7 +166,7 @@ err_cancelled:
     End Sub
 
     Private Sub optMultipleFiles_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optMultipleFiles.CheckedChanged
-        If CBool(eventSender.Checked) = True Then
+        If eventSender.Checked = True Then
             cmdSelectFile.Enabled = False
             txtFile.Enabled = False
             'enable multiple file
@@ -176,7 +176,7 @@ err_cancelled:
     End Sub
 
     Private Sub optSelectFolder_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optSelectFolder.CheckedChanged
-        If CBool(eventSender.Checked) = True Then
+        If eventSender.Checked = True Then
             setInputFileOption()
             setFolderControl()
             setPrefixSuffix()
@@ -209,7 +209,7 @@ err_cancelled:
 
     Private Sub optSingleFile_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optSingleFile.CheckedChanged
         'if single file clicked then disable all controls for multiple file
-        If CBool(eventSender.Checked) = True Then
+        If eventSender.Checked = True Then
             cmdSelectFile.Enabled = True
             txtFile.Enabled = True
             EnableFrame(frameFolder, False)
@@ -218,13 +218,13 @@ err_cancelled:
     End Sub
 
     Private Sub optUsePrefix_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optUsePrefix.CheckedChanged
-        If CBool(eventSender.Checked) = True Then
+        If eventSender.Checked = True Then
             setPrefixSuffix()
         End If
     End Sub
 
     Private Sub optUseSuffix_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optUseSuffix.CheckedChanged
-        If CBool(eventSender.Checked) = True Then
+        If eventSender.Checked = True Then
             setPrefixSuffix()
         End If
     End Sub

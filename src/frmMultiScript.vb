@@ -194,7 +194,7 @@ ErrorHandler:
 			filename = VB6.Format(Today, "yyyymmdd") + VB6.Format(TimeOfDay, "hhmmss")
 			pdfInputFilename = tAppdatadir & "\" & filename & ".pdftext"
 			cmdstring = """" & procname & """ " & " """ & inputFullPath & """ " & " """ & pdfInputFilename & """ "
-			Call Shell32Bit(CStr(cmdstring), "Yes")
+			Call Shell32Bit(cmdstring, "Yes")
 			Call unicodeToAscii(pdfInputFilename)
 		End If
 		
@@ -242,7 +242,7 @@ ErrorHandler:
 				procname = My.Application.Info.DirectoryPath & "\parse.exe"
 				cmdstring = """" & procname & """" & " -i " & """" & pdfInputFilename & """" & " -c " & """" & scriptFullname & """" & " -o " & """" & outputFullPath & """" & " -s " & """" & scriptSectionsFilename & """" & " -l " & """" & scriptErrorFilename & """"
 				
-				Call Shell32Bit(CStr(cmdstring), "Yes")
+				Call Shell32Bit(cmdstring, "Yes")
 				System.Windows.Forms.Application.DoEvents()
 				
 				status = "Done"

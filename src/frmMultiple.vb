@@ -284,7 +284,7 @@ ErrorHandler:
 					' arguments.
 					p2tpdfCmd = """" & p2tpdfPath & """" & "  """ & inputFname & """" & "  """ & actualInputFile & """" & " "
 
-					Shell32Bit((p2tpdfCmd), "Yes")
+					Shell32Bit(p2tpdfCmd, "Yes")
 
 					unicodeToAscii(actualInputFile)
 				End If
@@ -298,7 +298,7 @@ ErrorHandler:
 				p2tpdfPath = My.Application.Info.DirectoryPath & "\parse.exe"
 				p2tpdfCmd = """" & p2tpdfPath & """" & " -i " & """" & actualInputFile & """" & " -c " & """" & keylist & """" & " -o " & """" & fnOutfile & """" & " -s " & """" & sectionFile & """" & " -l " & """" & csvFile & """"
 
-				Shell32Bit((p2tpdfCmd), "Yes")
+				Shell32Bit(p2tpdfCmd, "Yes")
 
 				If outFileSingleMultiple = "SINGLE" Then
 					' Empty or missing results add nothing to the combined file.

@@ -25,8 +25,8 @@ Friend Class frmResizeHorizontal
 			Me.BackColor = System.Drawing.SystemColors.AppWorkspace
 			drag = True
 		End If
-		prevX = CShort(X)
-		prevY = CShort(Y)
+		prevX = X
+		prevY = Y
 	End Sub
 	
 	Private Sub frmResizeHorizontal_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
@@ -37,9 +37,9 @@ Friend Class frmResizeHorizontal
 		If drag Then
 			' Y is relative to the bar, so moving Top by Y - prevY keeps the grab point under the
 			' cursor. Top stops at 0, so netY counts only the bar's own travel.
-			netY = CShort(netY - Me.Top)
-			Me.Top = BiggerInt(0, CInt(Me.Top + (Y - prevY)))
-			netY = CShort(netY + Me.Top)
+			netY = netY - Me.Top
+			Me.Top = BiggerInt(0, Me.Top + (Y - prevY))
+			netY = netY + Me.Top
 		End If
 	End Sub
 	

@@ -302,10 +302,10 @@ Partial Friend Class frmTextControl
 
         richTextInput.Left = 0
         richTextInput.Top = 0
-        richTextInput.Width = CInt(tabFiles.Width)
+        richTextInput.Width = tabFiles.Width
         ' Box height is tab height less tab strip and status row, for example 400 - 18 - 30 = 352;
         ' the status labels sit at that same offset.
-        richTextInput.Height = BiggerInt(0, CInt(tabFiles.Height - tabFiles.ItemSize.Height - statusHeight))
+        richTextInput.Height = BiggerInt(0, tabFiles.Height - tabFiles.ItemSize.Height - statusHeight)
         richTextInput.RightMargin = (richTextInput.Width * 100)
         ' Wrapping stays off so GetLineFromCharIndex in setPositionLabel counts text lines, not
         ' wrapped screen rows.
@@ -313,14 +313,14 @@ Partial Friend Class frmTextControl
         richTextInput.ScrollBars = Windows.Forms.RichTextBoxScrollBars.ForcedBoth
 
         lblInputStatus.Left = 0
-        lblInputStatus.Width = CInt(tabFiles.Width - statusWidth)
-        lblInputStatus.Top = BiggerInt(0, CInt(tabFiles.Height - tabFiles.ItemSize.Height - statusHeight))
+        lblInputStatus.Width = tabFiles.Width - statusWidth
+        lblInputStatus.Top = BiggerInt(0, tabFiles.Height - tabFiles.ItemSize.Height - statusHeight)
         lblInputStatus.Height = statusHeight
 
         ' The cursor label is right-aligned, 10 pixels in from the right edge.
-        lblInputCursor.Left = BiggerInt(0, CInt(tabFiles.Width - statusWidth - 10))
+        lblInputCursor.Left = BiggerInt(0, tabFiles.Width - statusWidth - 10)
         lblInputCursor.Width = statusWidth
-        lblInputCursor.Top = BiggerInt(0, CInt(tabFiles.Height - tabFiles.ItemSize.Height - statusHeight))
+        lblInputCursor.Top = BiggerInt(0, tabFiles.Height - tabFiles.ItemSize.Height - statusHeight)
         lblInputCursor.Height = statusHeight
         lblInputCursor.TextAlign = ContentAlignment.TopRight
 
@@ -329,20 +329,20 @@ Partial Friend Class frmTextControl
 
         richTextScript.Left = 0
         richTextScript.Top = 0
-        richTextScript.Width = CInt(tabFiles.Width)
-        richTextScript.Height = BiggerInt(0, CInt(tabFiles.Height - tabFiles.ItemSize.Height - statusHeight))
+        richTextScript.Width = tabFiles.Width
+        richTextScript.Height = BiggerInt(0, tabFiles.Height - tabFiles.ItemSize.Height - statusHeight)
         richTextScript.RightMargin = (richTextScript.Width * 100)
         richTextScript.WordWrap = False
         richTextScript.ScrollBars = Windows.Forms.RichTextBoxScrollBars.ForcedBoth
 
         lblScriptStatus.Left = 0
-        lblScriptStatus.Width = CInt(tabFiles.Width - statusWidth)
-        lblScriptStatus.Top = BiggerInt(0, CInt(tabFiles.Height - tabFiles.ItemSize.Height - statusHeight))
+        lblScriptStatus.Width = tabFiles.Width - statusWidth
+        lblScriptStatus.Top = BiggerInt(0, tabFiles.Height - tabFiles.ItemSize.Height - statusHeight)
         lblScriptStatus.Height = statusHeight
 
-        lblScriptCursor.Left = BiggerInt(0, CInt(tabFiles.Width - statusWidth - 10))
+        lblScriptCursor.Left = BiggerInt(0, tabFiles.Width - statusWidth - 10)
         lblScriptCursor.Width = statusWidth
-        lblScriptCursor.Top = BiggerInt(0, CInt(tabFiles.Height - tabFiles.ItemSize.Height - statusHeight))
+        lblScriptCursor.Top = BiggerInt(0, tabFiles.Height - tabFiles.ItemSize.Height - statusHeight)
         lblScriptCursor.Height = statusHeight
         lblScriptCursor.TextAlign = ContentAlignment.TopRight
 
@@ -351,20 +351,20 @@ Partial Friend Class frmTextControl
 
         richTextOutput.Left = 0
         richTextOutput.Top = 0
-        richTextOutput.Width = CInt(tabFiles.Width)
-        richTextOutput.Height = BiggerInt(0, CInt(tabFiles.Height - tabFiles.ItemSize.Height - statusHeight))
+        richTextOutput.Width = tabFiles.Width
+        richTextOutput.Height = BiggerInt(0, tabFiles.Height - tabFiles.ItemSize.Height - statusHeight)
         richTextOutput.RightMargin = (richTextOutput.Width * 100)
         richTextOutput.WordWrap = False
         richTextOutput.ScrollBars = Windows.Forms.RichTextBoxScrollBars.ForcedBoth
 
         lblOutputStatus.Left = 0
-        lblOutputStatus.Width = CInt(tabFiles.Width - statusWidth)
-        lblOutputStatus.Top = BiggerInt(0, CInt(tabFiles.Height - tabFiles.ItemSize.Height - statusHeight))
+        lblOutputStatus.Width = tabFiles.Width - statusWidth
+        lblOutputStatus.Top = BiggerInt(0, tabFiles.Height - tabFiles.ItemSize.Height - statusHeight)
         lblOutputStatus.Height = statusHeight
 
-        lblOutputCursor.Left = BiggerInt(0, CInt(tabFiles.Width - statusWidth - 10))
+        lblOutputCursor.Left = BiggerInt(0, tabFiles.Width - statusWidth - 10)
         lblOutputCursor.Width = statusWidth
-        lblOutputCursor.Top = BiggerInt(0, CInt(tabFiles.Height - tabFiles.ItemSize.Height - statusHeight))
+        lblOutputCursor.Top = BiggerInt(0, tabFiles.Height - tabFiles.ItemSize.Height - statusHeight)
         lblOutputCursor.Height = statusHeight
         lblOutputCursor.TextAlign = ContentAlignment.TopRight
 
@@ -654,7 +654,7 @@ Partial Friend Class frmTextControl
 		' Skipped while minimized, where the client area is empty and every box would shrink to
 		' nothing.
 		If Not WindowState = System.Windows.Forms.FormWindowState.Minimized Then
-			zk = CShort(tabFiles.SelectedIndex)
+			zk = tabFiles.SelectedIndex
 			AlignTabs()
 			AlignRichTexts()
 			' AlignRichTexts switches tabs, so the user's tab is put back.
@@ -906,7 +906,7 @@ ErrHandler:
         Dim dbRichText As RichTextBox
         ' Before Init finishes, tab switches made during layout do not move focus.
         If activated_Renamed Then
-            Select Case CShort(tabFiles.SelectedIndex)
+            Select Case tabFiles.SelectedIndex
                 Case 0
                     dbRichText = richTextInput
                 Case 1
