@@ -42,12 +42,9 @@ Friend Class frmFind
 	''' Cancel is forced False, so the close goes ahead after hiding and refocusing richText.
 	''' </summary>
 	Private Sub frmFind_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim Cancel As Boolean = eventArgs.Cancel
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
-		Cancel = False
         Me.Hide()
 		richText.Focus()
-        eventArgs.Cancel = Cancel
+        eventArgs.Cancel = False
     End Sub
 	
 	''' <summary>

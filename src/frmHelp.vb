@@ -14,9 +14,7 @@ Friend Class frmHelp
 	End Sub
 	
 	Private Sub frmHelp_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim fso As Object
         AlignBrowser()
-		fso = CreateObject("Scripting.FileSystemObject")
         ' Dir returns an empty string when the help file is missing.
         If Dir(My.Application.Info.DirectoryPath + "\EvbeLio-Help.htm") <> "" Then
             helpBrowser.Navigate(New System.Uri("about:blank"))

@@ -159,20 +159,18 @@ ErrorHandler:
 		screenState = "PROCESSING"
 		Call SetControls()
 		stopSignal = False
-		Dim i, j As Object
-		Dim filename, ext As Object
-		Dim inputForScriptFilename, foldername, scriptFilename, scriptFullname As String
+		Dim i As Object
+		Dim filename As Object
+		Dim scriptFilename, scriptFullname As String
 		Dim inputFullPath, scriptFolder, outputFolder, outputFilename, scriptOutputFolder As String
 		Dim outputFullPath As String
 		Dim scriptErrorFilename, scriptSectionsFilename As String
 		Dim cmdstring, procname As Object
-		Dim status, tempscriptOutputFolder As String
+		Dim status As String
 		Dim fileSyst As Object
 		Dim uFile As Object
 		Dim tAppdatadir As String
-		Dim conversionWaitCount As Short
-		Dim pdfInputFilename, pdfOutputFilename As String
-		Dim pdfInputFilenameMsg As String
+		Dim pdfInputFilename As String
 		
 		tAppdatadir = appdatadir
 		

@@ -24,12 +24,9 @@ Friend Class frmReplace
 	End Sub
 	
 	Private Sub frmReplace_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-		Dim Cancel As Boolean = eventArgs.Cancel
-		Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
-		Cancel = False
 		Me.Hide()
 		richText.Focus()
-		eventArgs.Cancel = Cancel
+		eventArgs.Cancel = False
 	End Sub
 	
 	Private Sub txtReplace_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtReplace.KeyPress

@@ -16,8 +16,6 @@ Friend Class frmResizeHorizontal
 	End Sub
 	
 	Private Sub frmResizeHorizontal_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
-		Dim button As Short = CShort(eventArgs.Button \ &H100000)
-		Dim shift As Short = CShort(System.Windows.Forms.Control.ModifierKeys \ &H10000)
 		Dim X As Single = eventArgs.X
 		Dim Y As Single = eventArgs.Y
 		If Not drag Then
@@ -30,9 +28,6 @@ Friend Class frmResizeHorizontal
 	End Sub
 	
 	Private Sub frmResizeHorizontal_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
-		Dim button As Short = CShort(eventArgs.Button \ &H100000)
-		Dim shift As Short = CShort(System.Windows.Forms.Control.ModifierKeys \ &H10000)
-		Dim X As Single = eventArgs.X
 		Dim Y As Single = eventArgs.Y
 		If drag Then
 			' Y is relative to the bar, so moving Top by Y - prevY keeps the grab point under the
@@ -44,10 +39,6 @@ Friend Class frmResizeHorizontal
 	End Sub
 	
 	Private Sub frmResizeHorizontal_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
-		Dim button As Short = CShort(eventArgs.Button \ &H100000)
-		Dim shift As Short = CShort(System.Windows.Forms.Control.ModifierKeys \ &H10000)
-		Dim X As Single = eventArgs.X
-		Dim Y As Single = eventArgs.Y
 		drag = False
 		' The editor grows by netY while the panes below shrink and move down by the same amount.
 		' Dragging 5 down adds 5 to the editor and takes 5 from each lower pane, each floored at

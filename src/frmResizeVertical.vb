@@ -19,8 +19,6 @@ Friend Class frmResizeVertical
 	End Sub
 	
     Private Sub frmResizeVertical_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = eventArgs.X
         Dim Y As Single = eventArgs.Y
         If Not drag Then
@@ -32,10 +30,7 @@ Friend Class frmResizeVertical
     End Sub
 	
     Private Sub frmResizeVertical_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = eventArgs.X
-        Dim Y As Single = eventArgs.Y
         If drag Then
             ' X is relative to the bar, which follows the cursor, so X - prevX is just the step
             ' since the last move and prevX stays fixed. Left stops at 0, so netX counts only the
@@ -49,10 +44,6 @@ Friend Class frmResizeVertical
     End Sub
 	
     Private Sub frmResizeVertical_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = eventArgs.X
-        Dim Y As Single = eventArgs.Y
         drag = False
         frmError.Width = BiggerInt(0, frmError.Width + netX)
         frmSection.Left = BiggerInt(0, frmSection.Left + netX)

@@ -6,8 +6,6 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Friend Class frmTextControl
 	Inherits System.Windows.Forms.Form
 	
-	Private fileType As String
-	
     ''' <summary>
     ''' Index 0 stays unset; isKeyword reads 1 to UBound, so a new keyword needs both a higher bound
     ''' and an entry in initKeyWords.
@@ -70,14 +68,12 @@ Partial Friend Class frmTextControl
 	
 	Public Function isKeyword(ByRef pWord As String) As Boolean
 		
-		Dim keyWord As Object
 		Dim ZK As Integer
 		isKeyword = False
 		' Linear scan over every entry for each word; matches exist only after initKeyWords has
 		' run.
 		For ZK = 1 To UBound(keyWordArray)
-			keyWord = keyWordArray(ZK)
-			If pWord = keyWord Then
+			If pWord = keyWordArray(ZK) Then
 				isKeyword = True
 				Exit For
 			End If
@@ -576,9 +572,6 @@ Partial Friend Class frmTextControl
     Private Sub frmTextControl_FormClosing(ByVal eventSender As System.Object, _
 	ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 		
-		' Cancel starts from the incoming value, so an earlier veto is kept.
-		Dim Cancel As Boolean = eventArgs.Cancel
-		Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
 		Dim answer As Object
 		
 		' Files are asked about in the order input, script, output; a Cancel or a save returning
@@ -588,16 +581,14 @@ Partial Friend Class frmTextControl
 			If answer = MsgBoxResult.Yes Then 
 				answer = inputSave()
 				If answer = False Then
-					Cancel = True
-					eventArgs.Cancel = Cancel
+					eventArgs.Cancel = True
 					Exit Sub
 				End If
 			Else
 				If answer = MsgBoxResult.No Then 
 				Else
 					If answer = MsgBoxResult.Cancel Then 
-						Cancel = True
-						eventArgs.Cancel = Cancel
+						eventArgs.Cancel = True
 						Exit Sub
 					End If
 				End If
@@ -609,16 +600,14 @@ Partial Friend Class frmTextControl
 			If answer = MsgBoxResult.Yes Then 
 				answer = scriptSave()
 				If answer = False Then
-					Cancel = True
-					eventArgs.Cancel = Cancel
+					eventArgs.Cancel = True
 					Exit Sub
 				End If
 			Else
 				If answer = MsgBoxResult.No Then 
 				Else
 					If answer = MsgBoxResult.Cancel Then 
-						Cancel = True
-						eventArgs.Cancel = Cancel
+						eventArgs.Cancel = True
 						Exit Sub
 					End If
 				End If
@@ -630,22 +619,19 @@ Partial Friend Class frmTextControl
 			If answer = MsgBoxResult.Yes Then 
 				answer = outputSave()
 				If answer = False Then
-					Cancel = True
-					eventArgs.Cancel = Cancel
+					eventArgs.Cancel = True
 					Exit Sub
 				End If
 			Else
 				If answer = MsgBoxResult.No Then 
 				Else
 					If answer = MsgBoxResult.Cancel Then 
-						Cancel = True
-						eventArgs.Cancel = Cancel
+						eventArgs.Cancel = True
 						Exit Sub
 					End If
 				End If
 			End If
 		End If
-		eventArgs.Cancel = Cancel
 	End Sub
 
 	Private Sub frmTextControl_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
@@ -835,7 +821,6 @@ ErrHandler:
 
     Private Sub HandleKeyUp(ByRef fileType As String, ByRef KeyCode As Short, ByRef Shift As Short)
 
-        Dim dbRichText As Object
         Dim dbTextCursor As Integer
 
         If KeyCode = Keys.F3 Then
@@ -870,18 +855,17 @@ ErrHandler:
             End If
 
             If fileType = "Script" Then
-                dbRichText = richTextScript
                 ' Reformatting moves the selection, so it is skipped while a modifier is held or
                 ' text is selected; otherwise the selection would be lost.
-                If Shift <> 0 Or dbRichText.SelectionLength <> 0 Then
+                If Shift <> 0 Or richTextScript.SelectionLength <> 0 Then
                     Exit Sub
                 End If
                 ' The caret is saved and put back because formatForKeywords leaves a selection
                 ' behind.
-                dbTextCursor = dbRichText.SelectionStart
+                dbTextCursor = richTextScript.SelectionStart
                 formatAround(dbTextCursor, dbTextCursor)
-                dbRichText.SelectionStart = dbTextCursor
-                dbRichText.SelectionLength = 0
+                richTextScript.SelectionStart = dbTextCursor
+                richTextScript.SelectionLength = 0
             End If
 
         End If
@@ -901,8 +885,6 @@ ErrHandler:
     End Sub
 
     Private Sub tabFiles_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tabFiles.SelectedIndexChanged
-        Static TabStatic As Short = CShort(tabFiles.SelectedIndex)
-
         Dim dbRichText As RichTextBox
         ' Before Init finishes, tab switches made during layout do not move focus.
         If activated_Renamed Then
@@ -917,7 +899,6 @@ ErrHandler:
             dbRichText.Focus()
         End If
 
-        TabStatic = CShort(tabFiles.SelectedIndex)
     End Sub
 
 End Class

@@ -145,9 +145,6 @@ Friend Class mdiEvbelio
 	''' so that flag must be set elsewhere for the application to close.
 	''' </summary>
 	Private  Sub mdiEvbelio_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim cancel As Boolean = eventArgs.Cancel
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
-
         ' The backing field m_frmHelp is tested instead of frmHelp because reading a My.Forms
         ' default instance creates it when absent, which would build the help form only to close
         ' it.
@@ -155,7 +152,7 @@ Friend Class mdiEvbelio
             frmHelp.Close()
         End If
 
-        If cancel Then
+        If eventArgs.Cancel Then
             ' A child window kept its unsaved file, so the program stays open.
         ElseIf licenseType = "DEMO" And Not contactShown Then
             'UPGRADE_WARNING(Form method frmMDI.Hide se actualizó a Form.Hide. Haga clic aquí para obtener más información.)

@@ -67,11 +67,8 @@ L0:
         Exit Sub
 ' Errors are reported and then swallowed, so callers continue even if the process never started.
 L2:
-        Dim IError As Integer
-        IError = Err.Number
         MsgBox("Error #" & Err.Number & ": " & ErrorToString() & " in SHELL32Bit..")
         Resume L0
-        Resume
     End Sub
     ''' <summary>
     ''' Tab indexes are fixed: 0 Input, 1 Script, 2 Output. A leading "*" marks unsaved changes, and
@@ -166,13 +163,11 @@ L2:
     ''' </summary>
     Sub inputNew()
         Dim msgResult As Object
-        Dim dummy As Boolean
 
         If inputFileChanged Then
             msgResult = MsgBox("Do you want to save the input file already open?", MsgBoxStyle.YesNoCancel)
             If msgResult = MsgBoxResult.Yes Then
-                dummy = inputSave()
-                If dummy = False Then
+                If inputSave() = False Then
                     Exit Sub
                 End If
             ElseIf msgResult = MsgBoxResult.No Then
@@ -227,7 +222,6 @@ L2:
     Sub inputOpen(Optional ByRef paramInputFilename As String = "")
         Dim msgResult As Object
         Dim dummy As Object
-        Dim fs As Object
 
         On Error GoTo BadOpen
 
@@ -256,8 +250,6 @@ L2:
         End If
 
         If inputfilename = "" Then inputfilename = previousFileName : Exit Sub
-
-        fs = CreateObject("Scripting.FileSystemObject")
 
         ' A missing file goes to BadOpen with Err.Number 0, which shows "Action failed".
         If Dir(inputfilename) = "" Then GoTo BadOpen
@@ -382,13 +374,11 @@ BadSave:
     End Function
     Sub scriptNew()
         Dim msgResult As Object
-        Dim dummy As Boolean
 
         If scriptFileChanged Then
             msgResult = MsgBox("Do you want to save the script file already open?", MsgBoxStyle.YesNoCancel)
             If msgResult = MsgBoxResult.Yes Then
-                dummy = scriptSave()
-                If dummy = False Then
+                If scriptSave() = False Then
                     Exit Sub
                 End If
             ElseIf msgResult = MsgBoxResult.No Then
@@ -417,7 +407,6 @@ BadSave:
     End Sub
     Sub scriptOpen(Optional ByRef paramScriptFileName As String = "")
         Dim msgResult As Object
-        Dim fs As Object
 
         On Error GoTo BadOpen
 
@@ -447,7 +436,6 @@ BadSave:
 
         If scriptFileName = "" Then scriptFileName = previousFileName : Exit Sub
 
-        fs = CreateObject("Scripting.FileSystemObject")
         If Dir(scriptFileName) = "" Then GoTo BadOpen
         scriptFileChanged = False
         frmTextControl.richTextScript.LoadFile(scriptFileName, RichTextBoxStreamType.PlainText)
@@ -568,13 +556,11 @@ BadSave:
     End Function
     Sub outputNew()
         Dim msgResult As Object
-        Dim dummy As Boolean
 
         If outputFileChanged Then
             msgResult = MsgBox("Do you want to save the output file already open?", MsgBoxStyle.YesNoCancel)
             If msgResult = MsgBoxResult.Yes Then
-                dummy = outputSave()
-                If dummy = False Then
+                If outputSave() = False Then
                     Exit Sub
                 End If
             ElseIf msgResult = MsgBoxResult.No Then
@@ -593,7 +579,6 @@ BadSave:
     End Sub
     Sub outputOpen(Optional ByRef paramOutputFileName As String = "")
         Dim msgResult As Object
-        Dim fs As Object
         On Error GoTo BadOpen
 
         If outputFileChanged Then
@@ -622,7 +607,6 @@ BadSave:
 
         If outputFileName = "" Then outputFileName = previousFileName : Exit Sub
 
-        fs = CreateObject("Scripting.FileSystemObject")
         If Dir(outputFileName) = "" Then GoTo BadOpen
         outputFileChanged = False
         frmTextControl.richTextOutput.LoadFile(outputFileName, RichTextBoxStreamType.PlainText)
