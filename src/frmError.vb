@@ -7,7 +7,7 @@ Imports Microsoft.VisualBasic.Compatibility
 ''' </summary>
 Friend Class frmError
 	Inherits System.Windows.Forms.Form
-	Public activated_Renamed As Boolean
+	Public initialized As Boolean
 	''' <summary>
 	''' The label takes a fixed 30-pixel strip at the top and the text box fills the rest of the
 	''' client area.
@@ -33,10 +33,10 @@ Friend Class frmError
 		lblError.Text = " Errors"
 	End Sub
 	Sub Init()
-		If Not activated_Renamed Then
+		If Not initialized Then
 			Align()
 			InitFonts()
-			activated_Renamed = True
+			initialized = True
 		End If
 	End Sub
 

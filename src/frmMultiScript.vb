@@ -168,7 +168,7 @@ ErrorHandler:
 		Dim cmdstring, procname As Object
 		Dim status As String
 		Dim fileSyst As Object
-		Dim uFile As Object
+		Dim errorLog As Object
 		Dim tAppdatadir As String
 		Dim pdfInputFilename As String
 		
@@ -249,9 +249,8 @@ ErrorHandler:
 				' A missing error log leaves the status "Done". Only a log with at least one byte
 				' marks the row "Error".
 				If Dir(scriptErrorFilename) <> "" Then
-					' GetFile returns a file object; uFile is a reference to it.
-					uFile = fileSyst.GetFile(scriptErrorFilename)
-					If uFile.Size > 0 Then
+					errorLog = fileSyst.GetFile(scriptErrorFilename)
+					If errorLog.Size > 0 Then
 						status = "Error"
 					End If
 				End If

@@ -65,13 +65,13 @@ Friend Class frmMultiScriptOptions
 	
 	Private Sub cmdSelectFolder_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSelectFolder.Click
 		
-		Dim sho As Object
+		Dim shlApp As Object
 		
-		sho = CreateObject("Shell.Application")
+		shlApp = CreateObject("Shell.Application")
 		
 		' Late-bound Shell call, which needs Option Strict Off; Nothing means the user cancelled,
 		' so the old path stays.
-		shlFolder = sho.BrowseForFolder( _
+		shlFolder = shlApp.BrowseForFolder( _
 		Me.Handle.ToInt32, "Select a Directory", BIF_RETURNONLYFSDIRS)
 		
 		If Not shlFolder Is Nothing Then

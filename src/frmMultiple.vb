@@ -35,7 +35,7 @@ Friend Class frmMultiple
 		Dim tfilename, inputdir As String
 		Dim i, j As Short
 		Dim element As System.Windows.Forms.ListViewItem
-		Dim tempStr() As String
+		Dim inputFilenames() As String
 		Dim fileCount As Short
 
 		On Error GoTo ErrorHandler
@@ -46,14 +46,14 @@ Friend Class frmMultiple
 		mdiEvbelio.commdlgOpen.CheckPathExists = True
 		mdiEvbelio.commdlgOpen.ShowDialog()
 
-		tempStr = mdiEvbelio.commdlgOpen.FileNames
-		fileCount = UBound(tempStr) + 1
-		If fileCount = 0 OrElse (fileCount = 1 And tempStr(0) = "") Then
+		inputFilenames = mdiEvbelio.commdlgOpen.FileNames
+		fileCount = UBound(inputFilenames) + 1
+		If fileCount = 0 OrElse (fileCount = 1 And inputFilenames(0) = "") Then
 			Exit Sub
 		End If
 
 		For i = 0 To fileCount - 1
-			tfilename = tempStr(i)
+			tfilename = inputFilenames(i)
 			' Splits on the last path separator: folder goes to column 0, file name to column 1.
 			j = InStrRev(tfilename, System.IO.Path.DirectorySeparatorChar)
 			inputdir = Mid(tfilename, 1, j - 1)
@@ -182,24 +182,24 @@ ErrorHandler:
 	End Sub
 
 	Private Sub cmdProcess_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdProcess.Click
-		Dim column As Object
-		Dim p2tpdfCmd, tempStr As String
+		Dim errorLog As Object
+		Dim cmdstring, tempStr As String
 		Dim i As Object
 		Dim inputDir, inputFile, inputFname, actualInputFile As String
-		Dim keylist, fnOutfile, outputdir, outFile As String
-		Dim errorStr, sectionFile, csvFile As String
+		Dim scriptFile, fnOutfile, outputdir, outFile As String
+		Dim errorStr, sectionFile, errorFile As String
 		Dim objFSO As Object
-		Dim folders As String
+		Dim wdir As String
 		Dim rtlPos As Short
-		Dim p2tpdfPath As String
+		Dim procname As String
 
 		objFSO = CreateObject("Scripting.FileSystemObject")
 		screenState = "PROCESSING"
 		SetControls()
 		stopSignal = False
 
-		folders = appdatadir
-		DeleteAllFilesInDir(folders)
+		wdir = appdatadir
+		DeleteAllFilesInDir(wdir)
 
 		'Initialize progress
 		For i = 0 To lstFiles.Items.Count - 1
@@ -223,13 +223,13 @@ ErrorHandler:
 
 			inputFname = inputDir & "\" & inputFile
 
-			keylist = txtScript.Text
+			scriptFile = txtScript.Text
 
 			If outFileSingleMultiple = "SINGLE" Then
 				' Temp names are yyyymmddhhmmss plus "-" and the row index, e.g. "...-3" for row
 				' 3, so rows processed within the same second still get distinct files.
 				tempStr = VB6.Format(Today, "yyyymmdd") & VB6.Format(TimeOfDay, "hhmmss") & "-" & i
-				fnOutfile = folders & "\" & tempStr & ".out.txt"
+				fnOutfile = wdir & "\" & tempStr & ".out.txt"
 
 				rtlPos = InStrRev(outFileSingleName, System.IO.Path.DirectorySeparatorChar)
 				' The combined path is split on its last path separator so the Output File view can
@@ -239,7 +239,7 @@ ErrorHandler:
 			Else
 				tempStr = VB6.Format(Today, "yyyymmdd") & VB6.Format(TimeOfDay, "hhmmss") & "-" & i
 
-				sectionFile = folders & "\" & tempStr & ".igs"
+				sectionFile = wdir & "\" & tempStr & ".igs"
 
 				If outFolder = "SAME_AS_INPUT" Then
 					outputdir = inputDir
@@ -265,7 +265,7 @@ ErrorHandler:
 
 			' Writing the output over the input file or the script would destroy it, so such rows
 			' are skipped.
-			If fnOutfile = inputFname Or fnOutfile = keylist Then
+			If fnOutfile = inputFname Or fnOutfile = scriptFile Then
 				lstFiles.Items.Item(i).SubItems(2).Text = "Filename conflict. Skipping..."
 			Else
 				lstFiles.Items.Item(i).SubItems(2).Text = "Processing..."
@@ -274,31 +274,31 @@ ErrorHandler:
 
 				'Call p2t.exe to convert input file
 				If UCase(StrReverse(Mid(StrReverse(inputFname), 1, 4))) = "." & "PDF" Then
-					p2tpdfPath = My.Application.Info.DirectoryPath & "\p2t.exe"
+					procname = My.Application.Info.DirectoryPath & "\p2t.exe"
 
 					'Shell function on p2t.exe
 					tempStr = VB6.Format(Today, "yyyymmdd") & VB6.Format(TimeOfDay, "hhmmss") & "-" & i
 
-					actualInputFile = folders & "\" & tempStr & ".pdftext"
+					actualInputFile = wdir & "\" & tempStr & ".pdftext"
 					' Each path is quoted so folders with spaces reach p2t.exe as single
 					' arguments.
-					p2tpdfCmd = """" & p2tpdfPath & """" & "  """ & inputFname & """" & "  """ & actualInputFile & """" & " "
+					cmdstring = """" & procname & """" & "  """ & inputFname & """" & "  """ & actualInputFile & """" & " "
 
-					Shell32Bit(p2tpdfCmd, "Yes")
+					Shell32Bit(cmdstring, "Yes")
 
 					unicodeToAscii(actualInputFile)
 				End If
 
 				tempStr = VB6.Format(Today, "yyyymmdd") & VB6.Format(TimeOfDay, "hhmmss") & "-" & i
 
-				sectionFile = folders & "\" & tempStr & ".igs"
-				csvFile = folders & "\" & tempStr & ".igl"
+				sectionFile = wdir & "\" & tempStr & ".igs"
+				errorFile = wdir & "\" & tempStr & ".igl"
 
 				'Call parse.exe to execute EvbeLio script
-				p2tpdfPath = My.Application.Info.DirectoryPath & "\parse.exe"
-				p2tpdfCmd = """" & p2tpdfPath & """" & " -i " & """" & actualInputFile & """" & " -c " & """" & keylist & """" & " -o " & """" & fnOutfile & """" & " -s " & """" & sectionFile & """" & " -l " & """" & csvFile & """"
+				procname = My.Application.Info.DirectoryPath & "\parse.exe"
+				cmdstring = """" & procname & """" & " -i " & """" & actualInputFile & """" & " -c " & """" & scriptFile & """" & " -o " & """" & fnOutfile & """" & " -s " & """" & sectionFile & """" & " -l " & """" & errorFile & """"
 
-				Shell32Bit(p2tpdfCmd, "Yes")
+				Shell32Bit(cmdstring, "Yes")
 
 				If outFileSingleMultiple = "SINGLE" Then
 					' Empty or missing results add nothing to the combined file.
@@ -310,10 +310,10 @@ ErrorHandler:
 				errorStr = "Done"
 				' The row is marked "Error" only when parse.exe leaves a non-empty .igl log; a
 				' missing or empty log counts as success.
-				If Dir$(csvFile) <> "" Then
-					column = objFSO.GetFile(csvFile)
+				If Dir$(errorFile) <> "" Then
+					errorLog = objFSO.GetFile(errorFile)
 
-					If column.Size > 0 Then
+					If errorLog.Size > 0 Then
 						errorStr = "Error"
 					End If
 				End If
@@ -321,7 +321,7 @@ ErrorHandler:
 				' Columns 3-6 are filled only for processed rows; they feed the view buttons.
 				lstFiles.Items.Item(i).SubItems(3).text = outputdir
 				lstFiles.Items.Item(i).SubItems(4).text = outFile
-				lstFiles.Items.Item(i).SubItems(5).text = csvFile
+				lstFiles.Items.Item(i).SubItems(5).text = errorFile
 				lstFiles.Items.Item(i).SubItems(6).text = sectionFile
 			End If
 		Next i

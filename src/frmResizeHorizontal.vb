@@ -1,6 +1,6 @@
 Friend Class frmResizeHorizontal
 	Inherits System.Windows.Forms.Form
-	Public activated_Renamed As Boolean
+	Public initialized As Boolean
 	Private drag As Boolean
 	Private prevX, prevY As Short
 	''' <summary>

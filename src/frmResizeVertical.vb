@@ -7,7 +7,7 @@ Option Explicit On
 ''' </summary>
 Friend Class frmResizeVertical
 	Inherits System.Windows.Forms.Form
-	Public activated_Renamed As Boolean
+	Public initialized As Boolean
 	Dim drag As Boolean
 	Dim prevX As Short
 	Dim prevY As Short

@@ -12,7 +12,7 @@ Partial Friend Class frmTextControl
     ''' </summary>
     Dim keyWordArray(47) As String
 	
-	Public activated_Renamed As Boolean
+	Public initialized As Boolean
 	
 	Private Sub initKeyWords()
 		
@@ -446,7 +446,7 @@ Partial Friend Class frmTextControl
 
         ' Runs once per load; Load clears the flag. Tabs are sized before the boxes inside them,
         ' and keywords are filled before any formatting can find them.
-        If activated_Renamed = False Then
+        If initialized = False Then
 
             AlignTabs()
 
@@ -460,7 +460,7 @@ Partial Friend Class frmTextControl
 
             tabFiles.SelectedIndex = 0
 
-            activated_Renamed = True
+            initialized = True
 
         End If
 
@@ -468,7 +468,7 @@ Partial Friend Class frmTextControl
 
 	Private Sub frmTextControl_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		activated_Renamed = False
+		initialized = False
 		
 	End Sub
 	
@@ -481,12 +481,12 @@ Partial Friend Class frmTextControl
 		Dim pEnd As Integer
 		Dim zk As Integer
 		
-		Dim w As Object
-		Dim wC As String
+		Dim Ch As String
+		Dim Text As String
 		
 		With richTextScript
 			
-			wC = .Text
+			Text = .Text
 			
 			pStart = 0
 			beginIndex = beginIndex + 1
@@ -494,11 +494,11 @@ Partial Friend Class frmTextControl
 			
 			For zk = beginIndex To 1 Step -1
 				
-				w = Mid(wC, zk, 1)
-                If (w = Microsoft.VisualBasic.vbCrLf _
-                Or w = Microsoft.VisualBasic.Chr(13) _
-                Or w = Microsoft.VisualBasic.vbNewLine _
-                Or w = Microsoft.VisualBasic.Chr(10)) _
+				Ch = Mid(Text, zk, 1)
+                If (Ch = Microsoft.VisualBasic.vbCrLf _
+                Or Ch = Microsoft.VisualBasic.Chr(13) _
+                Or Ch = Microsoft.VisualBasic.vbNewLine _
+                Or Ch = Microsoft.VisualBasic.Chr(10)) _
                 And (beginIndex - zk > 1) Then
                     ' The range starts on the break itself; with no break found pStart stays 0 and
                     ' formatting starts at the top of the text.
@@ -507,15 +507,15 @@ Partial Friend Class frmTextControl
                 End If
             Next zk
 
-            pEnd = Len(wC)
+            pEnd = Len(Text)
 
-            For zk = endIndex To Len(wC)
+            For zk = endIndex To Len(Text)
 
-                w = Mid(wC, IIf(zk = 0, 1, zk), 1)
-                If w = Microsoft.VisualBasic.vbCrLf _
-                Or w = Microsoft.VisualBasic.Chr(13) _
-                Or w = Microsoft.VisualBasic.vbNewLine _
-                Or w = Microsoft.VisualBasic.Chr(10) Then
+                Ch = Mid(Text, IIf(zk = 0, 1, zk), 1)
+                If Ch = Microsoft.VisualBasic.vbCrLf _
+                Or Ch = Microsoft.VisualBasic.Chr(13) _
+                Or Ch = Microsoft.VisualBasic.vbNewLine _
+                Or Ch = Microsoft.VisualBasic.Chr(10) Then
                     ' pEnd is the 1-based position of the break, so the range ends on it; with
                     ' none it runs to the end of the text.
                     pEnd = zk
@@ -636,15 +636,15 @@ Partial Friend Class frmTextControl
 
 	Private Sub frmTextControl_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
 		
-		Dim zk As Short
+		Dim selectedTab As Short
 		' Skipped while minimized, where the client area is empty and every box would shrink to
 		' nothing.
 		If Not WindowState = System.Windows.Forms.FormWindowState.Minimized Then
-			zk = tabFiles.SelectedIndex
+			selectedTab = tabFiles.SelectedIndex
 			AlignTabs()
 			AlignRichTexts()
 			' AlignRichTexts switches tabs, so the user's tab is put back.
-			tabFiles.SelectedIndex = zk
+			tabFiles.SelectedIndex = selectedTab
 		End If
 		
 	End Sub
@@ -678,11 +678,11 @@ Partial Friend Class frmTextControl
 
         lblStatus.Text = " Row:" & CStr(newRowPos + 1) & " Col:" & CStr(newColPos + 1) & " "
 
-Exit_Init:
+Exit_Sub:
         Exit Sub
 
 ErrHandler:
-        Resume Exit_Init
+        Resume Exit_Sub
 
 	End Sub
 	
@@ -821,7 +821,7 @@ ErrHandler:
 
     Private Sub HandleKeyUp(ByRef fileType As String, ByRef KeyCode As Short, ByRef Shift As Short)
 
-        Dim dbTextCursor As Integer
+        Dim textCursor As Integer
 
         If KeyCode = Keys.F3 Then
             mdiEvbelio.mnuFindNext_Click(Nothing, New System.EventArgs())
@@ -862,9 +862,9 @@ ErrHandler:
                 End If
                 ' The caret is saved and put back because formatForKeywords leaves a selection
                 ' behind.
-                dbTextCursor = richTextScript.SelectionStart
-                formatAround(dbTextCursor, dbTextCursor)
-                richTextScript.SelectionStart = dbTextCursor
+                textCursor = richTextScript.SelectionStart
+                formatAround(textCursor, textCursor)
+                richTextScript.SelectionStart = textCursor
                 richTextScript.SelectionLength = 0
             End If
 
@@ -885,18 +885,18 @@ ErrHandler:
     End Sub
 
     Private Sub tabFiles_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tabFiles.SelectedIndexChanged
-        Dim dbRichText As RichTextBox
+        Dim richText As RichTextBox
         ' Before Init finishes, tab switches made during layout do not move focus.
-        If activated_Renamed Then
+        If initialized Then
             Select Case tabFiles.SelectedIndex
                 Case 0
-                    dbRichText = richTextInput
+                    richText = richTextInput
                 Case 1
-                    dbRichText = richTextScript
+                    richText = richTextScript
                 Case Else
-                    dbRichText = richTextOutput
+                    richText = richTextOutput
             End Select
-            dbRichText.Focus()
+            richText.Focus()
         End If
 
     End Sub

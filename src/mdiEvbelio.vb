@@ -41,7 +41,7 @@ Friend Class mdiEvbelio
 
 	
 	Private  Sub mdiEvbelio_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim toolbarHeight As Short
+        Dim stripThickness As Short
         Dim formSize As Size
 
         ' show splash form
@@ -57,9 +57,9 @@ Friend Class mdiEvbelio
             Exit Sub
         End If
 
-        ' This is the thickness of both resize strips, not of the toolbar. Every pane offset below
-        ' adds or subtracts it, so changing it moves all the splits together.
-        toolbarHeight = 5
+        ' Every pane offset below adds or subtracts the strips' thickness, so changing it moves all
+        ' the splits together.
+        stripThickness = 5
 
         frmTextControl.Show()
         frmError.Show()
@@ -88,38 +88,38 @@ Friend Class mdiEvbelio
         Next ctlMDI
 
         ' Arrange windows. ENH: fix widths based on screens
-        frmTextControl.activated_Renamed = False
+        frmTextControl.initialized = False
         frmTextControl.Top = 0
         frmTextControl.Left = 0
         frmTextControl.Width = formSize.Width
         ' The top pane takes 70% of the client height less one splitter strip. Example: a client
         ' height of 700 gives 490 - 5 = 485, so the strip covers 485 to 490 and frmError starts at
         ' 490.
-        frmTextControl.Height = formSize.Height * 7 / 10 - toolbarHeight
+        frmTextControl.Height = formSize.Height * 7 / 10 - stripThickness
         frmResizeHorizontal.Top = frmTextControl.Height
         frmResizeHorizontal.Left = 0
         frmResizeHorizontal.Width = frmTextControl.Width
-        frmResizeHorizontal.Height = toolbarHeight
+        frmResizeHorizontal.Height = stripThickness
         frmResizeHorizontal.Cursor = System.Windows.Forms.Cursors.SizeNS
 
-        frmError.activated_Renamed = False
+        frmError.initialized = False
         frmError.Top = formSize.Height * 7 / 10
         frmError.Left = 0
         ' The / operator yields a Double, which Option Strict Off rounds into the integer
         ' property. Example: a width of 1000 gives 333 - 5 = 328, so the vertical strip spans 328
         ' to 333. frmSection then starts at 333 with width 667, and the three parts fill the 1000
         ' pixels.
-        frmError.Width = formSize.Width / 3 - toolbarHeight
+        frmError.Width = formSize.Width / 3 - stripThickness
         ' The lower panes take the remaining 30%; with a height of 700 this is 210, ending exactly
         ' at 700.
         frmError.Height = formSize.Height * 3 / 10
         frmResizeVertical.Top = frmError.Top
         frmResizeVertical.Left = frmError.Width
-        frmResizeVertical.Width = toolbarHeight
+        frmResizeVertical.Width = stripThickness
         frmResizeVertical.Height = frmError.Height
         frmResizeVertical.Cursor = System.Windows.Forms.Cursors.SizeWE
 
-        frmSection.activated_Renamed = False
+        frmSection.initialized = False
         frmSection.Top = formSize.Height * 7 / 10
         frmSection.Left = formSize.Width / 3
         frmSection.Width = formSize.Width * 2 / 3

@@ -49,26 +49,26 @@ Module modMain
     ''' polls every 100 ms and calls DoEvents so the UI keeps repainting.
     ''' </summary>
     Public Sub Shell32Bit(ByVal JobToDo As String, Optional ByRef Wait As Object = Nothing) ' Wait can have ANY value of Variant
-        Dim PIDofShellCall As Integer
-        Dim RetVal As Integer
-        On Error GoTo L2
+        Dim processHandle As Integer
+        Dim exitCode As Integer
+        On Error GoTo ShellError
         'Start the job with Shell and open a handle to its process
-        PIDofShellCall = OpenProcess(PROCESS_QUERY_INFORMATION, 0, Shell(JobToDo, AppWinStyle.Hide))
+        processHandle = OpenProcess(PROCESS_QUERY_INFORMATION, 0, Shell(JobToDo, AppWinStyle.Hide))
         If Not IsNothing(Wait) Then
             ' Wait for the started process to end
             Do
-                GetExitCodeProcess(PIDofShellCall, RetVal)
+                GetExitCodeProcess(processHandle, exitCode)
                 System.Windows.Forms.Application.DoEvents()
                 Sleep(100)
-            Loop While RetVal = STILL_ACTIVE
+            Loop While exitCode = STILL_ACTIVE
         End If
-        CloseHandle(PIDofShellCall)
-L0:
+        CloseHandle(processHandle)
+ShellExit:
         Exit Sub
 ' Errors are reported and then swallowed, so callers continue even if the process never started.
-L2:
+ShellError:
         MsgBox("Error #" & Err.Number & ": " & ErrorToString() & " in SHELL32Bit..")
-        Resume L0
+        Resume ShellExit
     End Sub
     ''' <summary>
     ''' Tab indexes are fixed: 0 Input, 1 Script, 2 Output. A leading "*" marks unsaved changes, and
@@ -221,7 +221,7 @@ L2:
     End Sub
     Sub inputOpen(Optional ByRef paramInputFilename As String = "")
         Dim msgResult As Object
-        Dim dummy As Object
+        Dim cmd As Object
 
         On Error GoTo BadOpen
 
@@ -259,7 +259,7 @@ L2:
 
         ' A case-insensitive ".PDF" suffix means the file is converted to text by p2t.exe first.
         If UCase(StrReverse(Mid(StrReverse(inputfilename), 1, 4))) = ".PDF" Then
-            Dim f1 As String, f2 As String
+            Dim tmpFileName As String, pdfTextFile As String
             Dim dirname As String
             Dim p2tname As String
             dirname = appdatadir
@@ -267,15 +267,15 @@ L2:
             ' The data folder is emptied before every conversion, which also removes leftover temp
             ' files.
             Call DeleteAllFilesInDir(dirname)
-            f1 = VB6.Format(Today, "yyyymmdd") & VB6.Format(TimeOfDay, "hhmmss")
-            f2 = dirname & "\" & f1 & ".pdftext"
+            tmpFileName = VB6.Format(Today, "yyyymmdd") & VB6.Format(TimeOfDay, "hhmmss")
+            pdfTextFile = dirname & "\" & tmpFileName & ".pdftext"
             'quoted arguments to p2t executable
-            dummy = """" & p2tname & """ " & " """ & inputfilename & """ " & " """ & f2 & """ "
-            Shell32Bit(dummy, "Yes")
-            unicodeToAscii(f2)
+            cmd = """" & p2tname & """ " & " """ & inputfilename & """ " & " """ & pdfTextFile & """ "
+            Shell32Bit(cmd, "Yes")
+            unicodeToAscii(pdfTextFile)
             ' From here on the input file name is the converted text file in the data folder.
             ' Later saves write there, not to the PDF.
-            inputfilename = f2
+            inputfilename = pdfTextFile
         End If
 
         frmTextControl.richTextInput.LoadFile(inputfilename, RichTextBoxStreamType.PlainText)
@@ -297,7 +297,7 @@ BadOpen:
     Function inputSave() As Boolean
         On Error GoTo BadSave
 
-        Dim fs, thisString As Object
+        Dim fs, textFile As Object
 
         If inputfilename = "" Then
             inputSave = inputSaveAs()
@@ -309,13 +309,13 @@ BadOpen:
         If Dir(inputfilename) <> "" Then
             ' FileSystemObject mode 2 is ForWriting, which truncates the existing file before the
             ' buffer is written.
-            thisString = fs.OpenTextFile(inputfilename, 2)
+            textFile = fs.OpenTextFile(inputfilename, 2)
         Else
-            thisString = fs.CreateTextFile(inputfilename, True)
+            textFile = fs.CreateTextFile(inputfilename, True)
         End If
 
-        thisString.Write(frmTextControl.richTextInput.Text)
-        thisString.Close()
+        textFile.Write(frmTextControl.richTextInput.Text)
+        textFile.Close()
         inputFileChanged = False
         inputSave = True
         SetTabCaption("Input")
@@ -334,7 +334,7 @@ BadSave:
     Function inputSaveAs() As Boolean
         On Error GoTo BadSave
 
-        Dim fs, thisString As Object
+        Dim fs, textFile As Object
 
         mdiEvbelio.commdlgSave.FileName = ""
         mdiEvbelio.commdlgSave.Filter = "Evbelio Input File| *.*"
@@ -349,13 +349,13 @@ BadSave:
         fs = CreateObject("Scripting.FileSystemObject")
 
         If Dir(inputfilename) <> "" Then
-            thisString = fs.OpenTextFile(inputfilename, 2)
+            textFile = fs.OpenTextFile(inputfilename, 2)
         Else
-            thisString = fs.CreateTextFile(inputfilename, True)
+            textFile = fs.CreateTextFile(inputfilename, True)
         End If
 
-        thisString.Write(frmTextControl.richTextInput.Text)
-        thisString.Close()
+        textFile.Write(frmTextControl.richTextInput.Text)
+        textFile.Close()
         inputFileChanged = False
 
         SetFileNameCaption("Input")
@@ -456,7 +456,7 @@ BadOpen:
     Function scriptSave() As Boolean
         On Error GoTo BadSave
 
-        Dim fs, thisString As Object
+        Dim fs, textFile As Object
 
         If scriptFileName = "" Then
             scriptSave = scriptSaveAs()
@@ -473,13 +473,13 @@ BadOpen:
         fs = CreateObject("Scripting.FileSystemObject")
 
         If Dir(scriptFileName) <> "" Then
-            thisString = fs.OpenTextFile(scriptFileName, 2)
+            textFile = fs.OpenTextFile(scriptFileName, 2)
         Else
-            thisString = fs.CreateTextFile(scriptFileName, True)
+            textFile = fs.CreateTextFile(scriptFileName, True)
         End If
 
-        thisString.Write(frmTextControl.richTextScript.Text)
-        thisString.Close()
+        textFile.Write(frmTextControl.richTextScript.Text)
+        textFile.Close()
         scriptFileChanged = False
         scriptSave = True
 
@@ -504,7 +504,7 @@ BadSave:
     Function scriptSaveAs() As Boolean
         On Error GoTo BadSave
 
-        Dim fs, thisString As Object
+        Dim fs, textFile As Object
 
         'Changes in font were being lost earlier on when saveas button was pressed
         Dim currSelectionStart As Integer
@@ -525,13 +525,13 @@ BadSave:
         fs = CreateObject("Scripting.FileSystemObject")
 
         If Dir(scriptFileName) <> "" Then
-            thisString = fs.OpenTextFile(scriptFileName, 2)
+            textFile = fs.OpenTextFile(scriptFileName, 2)
         Else
-            thisString = fs.CreateTextFile(scriptFileName, True)
+            textFile = fs.CreateTextFile(scriptFileName, True)
         End If
 
-        thisString.Write(frmTextControl.richTextScript.Text)
-        thisString.Close()
+        textFile.Write(frmTextControl.richTextScript.Text)
+        textFile.Close()
         scriptFileChanged = False
 
         SetFileNameCaption("Script")
@@ -624,7 +624,7 @@ BadOpen:
     End Sub
     Function outputSave() As Boolean
         On Error GoTo BadSave
-        Dim fs, thisString As Object
+        Dim fs, textFile As Object
 
         If outputFileName = "" Then
             outputSave = outputSaveAs()
@@ -634,13 +634,13 @@ BadOpen:
         fs = CreateObject("Scripting.FileSystemObject")
 
         If Dir(outputFileName) <> "" Then
-            thisString = fs.OpenTextFile(outputFileName, 2)
+            textFile = fs.OpenTextFile(outputFileName, 2)
         Else
-            thisString = fs.CreateTextFile(outputFileName, True)
+            textFile = fs.CreateTextFile(outputFileName, True)
         End If
 
-        thisString.Write(frmTextControl.richTextOutput.Text)
-        thisString.Close()
+        textFile.Write(frmTextControl.richTextOutput.Text)
+        textFile.Close()
         outputFileChanged = False
         outputSave = True
         SetTabCaption("Output")
@@ -658,7 +658,7 @@ BadSave:
     End Function
     Function outputSaveAs() As Boolean
         On Error GoTo BadSave
-        Dim fs, thisString As Object
+        Dim fs, textFile As Object
 
         mdiEvbelio.commdlgSave.FileName = ""
         mdiEvbelio.commdlgSave.Filter = "Evbelio Output File| *.*"
@@ -673,13 +673,13 @@ BadSave:
         fs = CreateObject("Scripting.FileSystemObject")
 
         If Dir(outputFileName) <> "" Then
-            thisString = fs.OpenTextFile(outputFileName, 2)
+            textFile = fs.OpenTextFile(outputFileName, 2)
         Else
-            thisString = fs.CreateTextFile(outputFileName, True)
+            textFile = fs.CreateTextFile(outputFileName, True)
         End If
 
-        thisString.Write(frmTextControl.richTextOutput.Text)
-        thisString.Close()
+        textFile.Write(frmTextControl.richTextOutput.Text)
+        textFile.Close()
         outputFileChanged = False
 
         SetFileNameCaption("Output")
@@ -758,8 +758,8 @@ BadSave:
     ''' </summary>
     Sub RunExtract()
 
-        Dim filename As String
-        Dim fs, thisString As Object
+        Dim parsename As String
+        Dim fs, textFile As Object
 
         Dim cmdFilename As String
         Dim cmdScriptFilename As String
@@ -769,7 +769,7 @@ BadSave:
         Dim wdir As String
         Dim cmd As String
         Dim tmpFileName As String
-        Dim p As Object
+        Dim tempFile As Object
 
         wdir = appdatadir
         frmTextControl.richTextOutput.Text = ""
@@ -786,12 +786,12 @@ BadSave:
         If inputFileChanged Then
             cmdFilename = wdir & "\" & tmpFileName & ".igi"
             If Dir(cmdFilename) <> "" Then
-                thisString = fs.OpenTextFile(cmdFilename, 2)
+                textFile = fs.OpenTextFile(cmdFilename, 2)
             Else
-                thisString = fs.CreateTextFile(cmdFilename, True)
+                textFile = fs.CreateTextFile(cmdFilename, True)
             End If
-            thisString.Write(frmTextControl.richTextInput.Text)
-            thisString.Close()
+            textFile.Write(frmTextControl.richTextInput.Text)
+            textFile.Close()
 
         Else
             ' When nothing is changed, the saved file is passed directly.
@@ -801,12 +801,12 @@ BadSave:
         If scriptFileChanged Or scriptFileName = "" Then
             cmdScriptFilename = wdir & "\" & tmpFileName & ".igc"
             If Dir(cmdScriptFilename) <> "" Then
-                thisString = fs.OpenTextFile(cmdScriptFilename, 2)
+                textFile = fs.OpenTextFile(cmdScriptFilename, 2)
             Else
-                thisString = fs.CreateTextFile(cmdScriptFilename, True)
+                textFile = fs.CreateTextFile(cmdScriptFilename, True)
             End If
-            thisString.Write(frmTextControl.richTextScript.Text)
-            thisString.Close()
+            textFile.Write(frmTextControl.richTextScript.Text)
+            textFile.Close()
             frmTextControl.formatKeywords()
         Else
             cmdScriptFilename = scriptFileName
@@ -817,9 +817,9 @@ BadSave:
         sectionFilename = wdir & "\" & tmpFileName & ".igs"
         errorFilename = wdir & "\" & tmpFileName & ".igl"
 
-        filename = My.Application.Info.DirectoryPath & "\parse.exe"
+        parsename = My.Application.Info.DirectoryPath & "\parse.exe"
 
-        cmd = """" & filename & """ -i """ & _
+        cmd = """" & parsename & """ -i """ & _
             cmdFilename & """ -c """ & _
             cmdScriptFilename & """ -o """ & _
             outputFilename & """ -s """ & _
@@ -846,9 +846,9 @@ BadSave:
         End If
 
         If Dir(errorFilename) <> "" Then
-            thisString = fs.GetFile(errorFilename)
+            textFile = fs.GetFile(errorFilename)
 
-            If thisString.Size > 0 Then
+            If textFile.Size > 0 Then
                 frmError.richTextError.LoadFile(errorFilename, RichTextBoxStreamType.PlainText)
 
                 ' Colours the first 1000 characters of the error log red, then clears the
@@ -870,33 +870,33 @@ BadSave:
         ' user's own files.
         If cmdFilename = wdir & "\" & tmpFileName & ".igi" Then
             If Dir(cmdFilename) <> "" Then
-                p = fs.GetFile(cmdFilename)
-                p.Delete(True)
+                tempFile = fs.GetFile(cmdFilename)
+                tempFile.Delete(True)
             End If
         End If
 
         If cmdScriptFilename = wdir & "\" & tmpFileName & ".igc" Then
             If Dir(cmdScriptFilename) <> "" Then
-                p = fs.GetFile(cmdScriptFilename)
-                p.Delete(True)
+                tempFile = fs.GetFile(cmdScriptFilename)
+                tempFile.Delete(True)
             End If
         End If
 
         ' Output, section and error files are always temp files. They are deleted after their
         ' contents are loaded into the windows.
         If Dir(outputFilename) <> "" Then
-            p = fs.GetFile(outputFilename)
-            p.Delete(True)
+            tempFile = fs.GetFile(outputFilename)
+            tempFile.Delete(True)
         End If
 
         If Dir(sectionFilename) <> "" Then
-            p = fs.GetFile(sectionFilename)
-            p.Delete(True)
+            tempFile = fs.GetFile(sectionFilename)
+            tempFile.Delete(True)
         End If
 
         If Dir(errorFilename) <> "" Then
-            p = fs.GetFile(errorFilename)
-            p.Delete(True)
+            tempFile = fs.GetFile(errorFilename)
+            tempFile.Delete(True)
         End If
 
         ''Comment the following row if we want outputwindow
