@@ -273,7 +273,7 @@ ErrorHandler:
 				actualInputFile = inputFname
 
 				'Call p2t.exe to convert input file
-				If UCase(StrReverse(Mid(StrReverse(inputFname), 1, 4))) = "." & "PDF" Then
+				If UCase(StrReverse(Mid(StrReverse(inputFname), 1, 4))) = ".PDF" Then
 					procname = My.Application.Info.DirectoryPath & "\p2t.exe"
 
 					'Shell function on p2t.exe
