@@ -1,6 +1,5 @@
 Friend Class frmResizeHorizontal
 	Inherits System.Windows.Forms.Form
-	Public initialized As Boolean
 	Private drag As Boolean
 	Private prevX, prevY As Short
 	''' <summary>

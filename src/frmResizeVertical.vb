@@ -7,7 +7,6 @@ Option Explicit On
 ''' </summary>
 Friend Class frmResizeVertical
 	Inherits System.Windows.Forms.Form
-	Public initialized As Boolean
 	Dim drag As Boolean
 	Dim prevX As Short
 	Dim prevY As Short
