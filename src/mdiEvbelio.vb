@@ -153,7 +153,11 @@ Friend Class mdiEvbelio
         End If
 
         If eventArgs.Cancel Then
-            ' A child window kept its unsaved file, so the program stays open.
+            ' A child window kept its unsaved file, so the program stays open. The DEMO branch of an
+            ' earlier close may have hidden it, and Mono then takes it for minimized, so it is shown
+            ' maximized again, as mdiEvbelio_Load leaves it.
+            Show()
+            WindowState = System.Windows.Forms.FormWindowState.Maximized
         ElseIf licenseType = "DEMO" And Not contactShown Then
             'UPGRADE_WARNING(Form method frmMDI.Hide se actualizó a Form.Hide. Haga clic aquí para obtener más información.)
             Me.Hide()

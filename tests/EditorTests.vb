@@ -277,17 +277,21 @@ Public Class EditorTests
         UI.StartProgram()
         Dim shown = UI.Answering(Sub()
                                      ProgramState.ForgetChanges()
-                                     modMain.scriptFileChanged = True
+                                     Type(UI.Forms.frmTextControl.richTextInput, "keep")
                                      modMain.outputFileChanged = True
                                      Dim main = UI.Forms.mdiEvbelio
                                      main.mnuExit.PerformClick()
                                      Assert.False(main.Visible)
                                      Assert.True(UI.Forms.frmContactUs.Visible)
+                                     ' Cancel on the questions the contact screen's close asks again brings the hidden window back.
                                      UI.Forms.frmContactUs.cmdClose.PerformClick()
+                                     Assert.True(main.Visible)
+                                     Assert.Contains("keep", UI.Forms.frmTextControl.richTextInput.Text)
+                                     main.mnuExit.PerformClick()
                                      Assert.True(main.IsDisposed)
-                                 End Sub, "No", "No", "No", "No")
-        Assert.Equal(4, shown.Count)
-        Assert.Equal({"Do you want to save the script file?", "Do you want to save the output file?"}, shown.Take(2).ToArray())
+                                 End Sub, "No", "No", "No", "Cancel", "No", "No")
+        Assert.Equal(6, shown.Count)
+        Assert.Equal({"Do you want to save the input file?", "Do you want to save the output file?"}, shown.Take(2).ToArray())
     End Sub
 
 End Class
